@@ -1,0 +1,41 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class resistor_divider_clickable
+    Inherits resistor_divider
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        '
+        'resistor_divider_clickable
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Name = "resistor_divider_clickable"
+        Me.Resistance = New Single() {10.0!, 10.0!}
+        Me.Size = New System.Drawing.Size(65, 118)
+        Me.TrimmedEnabledResistors = New Boolean(1) {}
+        Me.TrimmedResistance = New Single(1) {}
+        Me.TrimmedResistorColor = New System.Drawing.Color() {System.Drawing.Color.Maroon, System.Drawing.Color.Maroon}
+        Me.Unit = New String() {"kΩ", "kΩ"}
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class
