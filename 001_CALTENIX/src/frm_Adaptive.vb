@@ -450,4 +450,8 @@ Public Class frm_Adaptive
         Variable_Change = True
         btn_Apply.BackgroundImage = (frm_Main.imlst_Buttons.Images(0))
     End Sub
+
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Public Sub Form_Setup()
+    End Sub
 End Class

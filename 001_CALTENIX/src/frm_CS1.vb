@@ -155,7 +155,7 @@ Public Class frm_CS1
     ''' </summary>
     Private Sub F31() Handles bx_FLAGINFaultTimingAction.boxChange1
         'change status of Flag
-        Flagin_F(2, Me.Name) = bx_FLAGINFaultTimingAction.popup.index
+        Flagin_F(2, Me.Name) = bx_FLAGINFaultTimingAction.popup.index(0)
         If Not Set_Val("Flagin Flag", Me.Name) Then Exit Sub
     End Sub
     Private Sub F32() Handles bx_FLAGINFaultTimingAction.boxChange2
@@ -166,7 +166,7 @@ Public Class frm_CS1
 
     Private Sub F11() Handles bx_CS1FastOCPFaultTimingAction.boxChange1
         'change status of Flag
-        CS1FOCP_F(2, Me.Name) = bx_CS1FastOCPFaultTimingAction.popup.index
+        CS1FOCP_F(2, Me.Name) = bx_CS1FastOCPFaultTimingAction.popup.index(0)
         If Not Set_Val("CS1FOCP Flag", Me.Name) Then Exit Sub
     End Sub
 
@@ -180,10 +180,10 @@ Public Class frm_CS1
         ' Popup index 0 is "Immediately" and sets the flag. Every other index selects a debounce
         ' one lower, e.g. index 1 ("2.6 ms Debounce") writes 0 and clears the flag. The debounce
         ' is written before the flag.
-        If bx_CS1AccurateOCPFaultTimingAction.popup.index = 0 Then
+        If bx_CS1AccurateOCPFaultTimingAction.popup.index(0) = 0 Then
             CS1AOCP_F(2, Me.Name) = 1
         Else
-            CS2_A_Debounce(Me.Name) = bx_CS1AccurateOCPFaultTimingAction.popup.index - 1
+            CS2_A_Debounce(Me.Name) = bx_CS1AccurateOCPFaultTimingAction.popup.index(0) - 1
             If Not Set_Val("CS2 A Debounce", Me.Name) Then Exit Sub
             CS1AOCP_F(2, Me.Name) = 0
         End If
@@ -335,5 +335,9 @@ Public Class frm_CS1
 
     Private Sub UpdateFFGain(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gain_FFGain.gainEdited
 
+    End Sub
+
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Public Sub Form_Setup()
     End Sub
 End Class

@@ -404,4 +404,11 @@ Public Class frm_CS2
 
         End Get
     End Property
+
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Public Sub Form_Setup()
+    End Sub
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Private Sub Range()
+    End Sub
 End Class

@@ -23,4 +23,31 @@ Partial Public Class frm_Filter
         End Get
     End Property
 
+
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Private Function ArcTan(ByVal Im As Double, ByVal Re As Double) As Double
+        Return 0
+    End Function
+    Private Sub FB_Init_Cal()
+    End Sub
+    Private Sub Digital_Init_Cal()
+    End Sub
+    Private Function Digital_Mag(ByVal f As Single) As Single
+        Return 0
+    End Function
+    Private Function Digital_Phase(ByVal f As Single) As Single
+        Return 0
+    End Function
+    Private Function FB_Mag(ByVal f As Single) As Single
+        Return 0
+    End Function
+    Private Function FB_Phase(ByVal f As Single) As Single
+        Return 0
+    End Function
+    Private Sub Plot_Digital_Phase()
+    End Sub
+    Private Sub Plot_FB_Mag()
+    End Sub
+    Private Sub Plot_FB_Phase()
+    End Sub
 End Class

@@ -159,4 +159,8 @@ Partial Public Class frm_Filter_New
             MyBase.Dispose(disposing)
         End Try
     End Sub
+
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Private Sub Fill_LC_Array()
+    End Sub
 End Class

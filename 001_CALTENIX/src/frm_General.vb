@@ -192,4 +192,8 @@ Public Class frm_General
             Return cp
         End Get
     End Property
+
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Public Sub Form_Setup()
+    End Sub
 End Class

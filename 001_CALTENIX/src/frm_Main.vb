@@ -23,7 +23,7 @@ Public Class frm_Main
         frm_Win_Navi.MdiParent = Me
         frm_DashBoard.MdiParent = Me
         frm_Registers.MdiParent = Me
-        frm_Indicators.MdiParent = Me
+        frm_IndFlags.MdiParent = Me
     End Sub
     Private Sub frm_Main_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         tmr_Resize.Enabled = True

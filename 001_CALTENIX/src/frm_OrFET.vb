@@ -97,4 +97,8 @@ Partial Public Class frm_OrFET
         End Get
     End Property
 
+
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Public Sub Form_Setup()
+    End Sub
 End Class

@@ -13,7 +13,7 @@ Partial Public Class frm_PWM
         Pwm_general1.set_initial(5, 0)
         first = True
         Setup_Fixed_Cmb()
-        Pwm_general1.set_RadioCheck(0, True)
+        Pwm_general1.RadioCheck(0) = True
         ' Cleared here as well, so the form starts with no pending changes even when Get_Values
         ' exits early.
         Variable_Change = False

@@ -303,4 +303,17 @@ Public Class frm_Voltage_Settings
                 pnl_AutoTrimVS1AndVS2.Visible = False
         End Select
     End Sub
+
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Public Sub Form_Setup()
+    End Sub
+    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Private Sub cmbx_VS3OVPLimit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+    Private Sub cmbx_VS1AccurateOVPLimit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+    Private Sub cmbx_cmbx_VS1FastOVPLimit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+    Private Sub cmbx_VS1UVPLimit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
 End Class

@@ -32,7 +32,7 @@ Partial Class frm_Win_Navi
         Me.WinNaviButtonContainer1.BackColor = System.Drawing.Color.FromArgb(CType(CType(60, Byte), Integer), CType(CType(60, Byte), Integer), CType(CType(60, Byte), Integer))
         Me.WinNaviButtonContainer1.Location = New System.Drawing.Point(45, 4)
         Me.WinNaviButtonContainer1.Name = "WinNaviButtonContainer1"
-        Me.WinNaviButtonContainer1.ScrollDirection = PRIRORIO10xx_GUI.WinNaviButtonContainer.ScrollType.NoScroll
+        Me.WinNaviButtonContainer1.ScrollDirection = PRIRORIO10xx_GUI.WinNaviButtonContainer.ScrollType.NONE
         Me.WinNaviButtonContainer1.ScrollEnable = False
         Me.WinNaviButtonContainer1.Size = New System.Drawing.Size(910, 40)
         Me.WinNaviButtonContainer1.TabIndex = 2
@@ -40,7 +40,7 @@ Partial Class frm_Win_Navi
         '
         'WinNaviRightArrow
         '
-        Me.WinNaviRightArrow.ArrowDirection = PRIRORIO10xx_GUI.WinNaviArrow.ArrowType.RightArrow
+        Me.WinNaviRightArrow.ArrowDirection = PRIRORIO10xx_GUI.WinNaviArrow.ArrowType.INCREASE
         Me.WinNaviRightArrow.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.WinNaviRightArrow.Location = New System.Drawing.Point(10, 8)
         Me.WinNaviRightArrow.Margin = New System.Windows.Forms.Padding(0)
@@ -50,7 +50,7 @@ Partial Class frm_Win_Navi
         '
         'WinNaviLeftArrow
         '
-        Me.WinNaviLeftArrow.ArrowDirection = PRIRORIO10xx_GUI.WinNaviArrow.ArrowType.LeftArrow
+        Me.WinNaviLeftArrow.ArrowDirection = PRIRORIO10xx_GUI.WinNaviArrow.ArrowType.DECREASE
         Me.WinNaviLeftArrow.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.WinNaviLeftArrow.Location = New System.Drawing.Point(965, 8)
         Me.WinNaviLeftArrow.Margin = New System.Windows.Forms.Padding(0)

@@ -81,15 +81,15 @@ Public Class frm_Win_Navi
     Private Sub WinNaviArrow_MouseEnter_Handler(ByVal sender As Object, ByVal e As EventArgs) Handles WinNaviLeftArrow.MouseEnter, WinNaviRightArrow.MouseEnter
         Select Case sender.Name
             Case WinNaviRightArrow.Name
-                WinNaviButtonContainer1.ScrollDirection = WinNaviButtonContainer.ScrollType.RightScroll
+                WinNaviButtonContainer1.ScrollDirection = WinNaviButtonContainer.ScrollType.RIGHT
             Case WinNaviLeftArrow.Name
-                WinNaviButtonContainer1.ScrollDirection = WinNaviButtonContainer.ScrollType.LeftScroll
+                WinNaviButtonContainer1.ScrollDirection = WinNaviButtonContainer.ScrollType.LEFT
         End Select
         WinNaviButtonContainer1.ScrollEnable = True
     End Sub
 
     Private Sub WinNaviArrow_MouseLeave_Handler(ByVal sender As Object, ByVal e As EventArgs) Handles WinNaviLeftArrow.MouseLeave, WinNaviRightArrow.MouseLeave
-        WinNaviButtonContainer1.ScrollDirection = WinNaviButtonContainer.ScrollType.NoScroll
+        WinNaviButtonContainer1.ScrollDirection = WinNaviButtonContainer.ScrollType.NONE
         WinNaviButtonContainer1.ScrollEnable = False
     End Sub
 

@@ -20,18 +20,20 @@ Public Class LC_stage_popup
         Next
         AddHandler EnableSecondLCStage.CheckedChanged, AddressOf updateValues
     End Sub
-    Public Function get_Value(ByVal index As Integer)
-        Return values(index).get_Value()
-    End Function
-    Public Sub set_Value(ByVal index As Integer, ByVal value As Single, Optional ByVal initialize As Boolean = False)
-        If initialize Then
-            _initialize = True
-            values(index).set_Value(value)
-            _initialize = False
-        Else
-            values(index).set_Value(value)
-        End If
-    End Sub
+    Public Property Value(ByVal index As Integer, Optional ByVal initialize As Boolean = False) As Object
+        Get
+            Return values(index).get_Value()
+        End Get
+        Set(ByVal value As Object)
+            If initialize Then
+                _initialize = True
+                values(index).set_Value(value)
+                _initialize = False
+            Else
+                values(index).set_Value(value)
+            End If
+        End Set
+    End Property
     Public Sub setEnableSecondStage(ByVal value As Boolean, Optional ByVal initialize As Boolean = False)
         If initialize Then
             _initialize = True

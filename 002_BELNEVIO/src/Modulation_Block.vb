@@ -20,33 +20,41 @@ Public Class Modulation_Block
         initialReading = True
     End Sub
     ' ################ Set Functions
-    Public Sub set_TRpos(ByVal index As Integer, ByVal state As Boolean)
-        ' An index outside 0..5 throws IndexOutOfRangeException.
-        mods(index).set_TRpos(state)
-    End Sub
-    Public Sub set_TRneg(ByVal index As Integer, ByVal state As Boolean)
-        mods(index).set_TRneg(state)
-    End Sub
-    Public Sub set_TFpos(ByVal index As Integer, ByVal state As Boolean)
-        mods(index).set_TFpos(state)
-    End Sub
-    Public Sub set_TFneg(ByVal index As Integer, ByVal state As Boolean)
-        mods(index).set_TFneg(state)
-    End Sub
     ' ############### End
     'Get-Functions
-    Public Function get_TRpos(ByVal index As Integer)
-        Return mods(index).get_TRpos()
-    End Function
-    Public Function get_TRneg(ByVal index As Integer)
-        Return mods(index).get_TRneg()
-    End Function
-    Public Function get_TFpos(ByVal index As Integer)
-        Return mods(index).get_TFpos()
-    End Function
-    Public Function get_TFneg(ByVal index As Integer)
-        Return mods(index).get_TFneg()
-    End Function
+    Public Property TRpos(ByVal index As Integer) As Boolean
+        Get
+            Return mods(index).get_TRpos()
+        End Get
+        Set(ByVal state As Boolean)
+            ' An index outside 0..5 throws IndexOutOfRangeException.
+            mods(index).set_TRpos(state)
+        End Set
+    End Property
+    Public Property TRneg(ByVal index As Integer) As Boolean
+        Get
+            Return mods(index).get_TRneg()
+        End Get
+        Set(ByVal state As Boolean)
+            mods(index).set_TRneg(state)
+        End Set
+    End Property
+    Public Property TFpos(ByVal index As Integer) As Boolean
+        Get
+            Return mods(index).get_TFpos()
+        End Get
+        Set(ByVal state As Boolean)
+            mods(index).set_TFpos(state)
+        End Set
+    End Property
+    Public Property TFneg(ByVal index As Integer) As Boolean
+        Get
+            Return mods(index).get_TFneg()
+        End Get
+        Set(ByVal state As Boolean)
+            mods(index).set_TFneg(state)
+        End Set
+    End Property
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' move it off

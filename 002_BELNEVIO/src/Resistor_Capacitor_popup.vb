@@ -75,20 +75,20 @@ Public Class resistor_capacitor_popup
 
     End Sub
 
-    Public Function get_Value(index As Integer) As Single
-        Return Convert.ToSingle(values(index).get_Value())
-    End Function
-
-    Public Sub set_Value(index As Integer, value As Single, Optional initialize As Boolean = False)
-        If initialize Then
-            _initialize = True
-            values(index).set_Value(value)
-            _initialize = False
-        Else
-            values(index).set_Value(value)
-        End If
-
-    End Sub
+    Public Property Value(index As Integer, Optional initialize As Boolean = False) As Single
+        Get
+            Return Convert.ToSingle(values(index).get_Value())
+        End Get
+        Set(value As Single)
+            If initialize Then
+                _initialize = True
+                values(index).set_Value(value)
+                _initialize = False
+            Else
+                values(index).set_Value(value)
+            End If
+        End Set
+    End Property
 
     ''' <summary>
     ''' Setting the state also changes the check box, so the flag keeps that change from being

@@ -4,7 +4,7 @@
 Public Class gui_eventargs
     Inherits EventArgs
 
-    Private index As String = ""
+    Public index As String = ""
 
     Public Function get_index() As String
         Return index

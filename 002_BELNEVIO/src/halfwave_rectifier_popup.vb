@@ -23,20 +23,22 @@ Public Class halfwave_rectifier_popup
         Dim rect As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
         e.Graphics.DrawRectangle(Pens.Black, rect)
     End Sub
-    Public Function get_Value(ByVal index As Integer) As Object
-        Return values(index).get_Value()
-    End Function
-    Public Sub set_Value(ByVal index As Integer, ByVal value As Single, Optional ByVal initialize As Boolean = False)
-        If initialize Then
-            ' While this is set, updateValues raises no valueEdited, so values loaded from code
-            ' are not reported as user edits.
-            _initialize = True
-            values(index).set_Value(value)
-            _initialize = False
-        Else
-            values(index).set_Value(value)
-        End If
-    End Sub
+    Public Property Value(ByVal index As Integer, Optional ByVal initialize As Boolean = False) As Object
+        Get
+            Return values(index).get_Value()
+        End Get
+        Set(ByVal value As Object)
+            If initialize Then
+                ' While this is set, updateValues raises no valueEdited, so values loaded from code
+                ' are not reported as user edits.
+                _initialize = True
+                values(index).set_Value(value)
+                _initialize = False
+            Else
+                values(index).set_Value(value)
+            End If
+        End Set
+    End Property
     Public Event valueEdited(ByVal sender As Object, ByVal e As EventArgs)
 
     Private Sub updateValues(sender As Object, e As EventArgs)

@@ -133,34 +133,36 @@ Public Class pwm_general
         combos(index).Items.Clear()
     End Sub
 
-    Public Function get_Check(ByRef index As Integer)
-        ' Indeterminate reads as False.
-        If checkboxes(index).CheckState = CheckState.Checked Then
-            Return True
-        Else
-            Return False
-        End If
-    End Function
-
-    Public Sub set_Check(ByRef index As Integer, ByRef state As Boolean)
-        If state Then
-            checkboxes(index).CheckState = CheckState.Checked
-        Else
-            checkboxes(index).CheckState = CheckState.Unchecked
-        End If
-    End Sub
+    Public Property Check(ByVal index As Integer) As Boolean
+        Get
+            ' Indeterminate reads as False.
+            If checkboxes(index).CheckState = CheckState.Checked Then
+                Return True
+            Else
+                Return False
+            End If
+        End Get
+        Set(ByVal state As Boolean)
+            If state Then
+                checkboxes(index).CheckState = CheckState.Checked
+            Else
+                checkboxes(index).CheckState = CheckState.Unchecked
+            End If
+        End Set
+    End Property
 
     Public Sub set_deltaLabel(ByRef str As String)
         Me.deltaT.Text = str
     End Sub
 
-    Public Function get_RadioCheck(ByRef index As Integer)
-        Return radios(index).Checked
-    End Function
-
-    Public Sub set_RadioCheck(ByRef index As Integer, ByRef state As Boolean)
-        radios(index).Checked = state
-    End Sub
+    Public Property RadioCheck(ByVal index As Integer) As Boolean
+        Get
+            Return radios(index).Checked
+        End Get
+        Set(ByVal state As Boolean)
+            radios(index).Checked = state
+        End Set
+    End Property
 
     Public Function get_FreqValue(ByRef index As Integer) As Double
         ' No selection gives 0. Non-numeric text throws.

@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class switch_3pin_updated
     Enum threePinSwitchState
+        NONE = 0
         STATE0 = 0
         STATE1 = 1
     End Enum

@@ -85,7 +85,8 @@ Public Class switch_5pin
     ''' returns 1. Nothing is returned only for a state outside 0 to 3, which the setters never
     ''' store.
     ''' </summary>
-    Function get_args()
+    ReadOnly Property args()
+        Get
         Dim arg As Object
         Select Case state
             Case 0
@@ -108,7 +109,8 @@ Public Class switch_5pin
                 Return Nothing
         End Select
 
-    End Function
+        End Get
+    End Property
 
     ''' <summary>
     ''' Re-raising the overlay's click as this control's Click both runs switchClick and notifies

@@ -46,8 +46,8 @@ Public Class topology_secondary1055
         Me.BackColor = Color.Transparent
         Me.DoubleBuffered = True
 
-        cmbx_SR1.SelectedIndex = _SRInputs(0)
-        cmbx_SR0.SelectedIndex = _SRInputs(1)
+        cmbx_SR0.SelectedIndex = _SRInputs(0)
+        cmbx_SR1.SelectedIndex = _SRInputs(1)
 
         setPicturesAndLocations()
 

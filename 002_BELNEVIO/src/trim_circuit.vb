@@ -219,12 +219,6 @@ Public Class trim_circuit
         CType(circuit, System.ComponentModel.ISupportInitialize).BeginInit()
     End Sub
 
-    'method that sets the values for the specified combobox
-    Public Sub set_value(ByRef index As Integer, ByRef val As Integer)
-        ' val is a position in Items, not the displayed number; -1 clears the selection.
-        combos(index).SelectedIndex = val
-
-    End Sub
 
     'method that sets the range of values for the specified combobox
     Public Sub set_range(ByRef index As Integer, ByRef startVal As Integer, ByRef endVal As Integer)
@@ -246,13 +240,18 @@ Public Class trim_circuit
         End If
     End Sub
 
-    'method that returns the index of the selected value to the caller- note that is will this have to be converted to a value via the range method
-    Public Function get_value(ByRef index As Integer) As String
-        ' Returns "-1" when nothing is selected; with a range, the value is startVal plus this
-        ' index.
-        Return CStr(combos(index).SelectedIndex)
-
-    End Function
+    'the index of the selected value in the specified combobox- note that is will this have to be converted to a value via the range method
+    Public Property value(ByVal index As Integer) As Integer
+        Get
+            ' Returns -1 when nothing is selected; with a range, the value is startVal plus this
+            ' index.
+            Return combos(index).SelectedIndex
+        End Get
+        Set(ByVal val As Integer)
+            ' val is a position in Items, not the displayed number; -1 clears the selection.
+            combos(index).SelectedIndex = val
+        End Set
+    End Property
 
     'Method that allows the programmer to input specific values and have them put in the list
     Public Sub set_items(ByRef index As Integer, ByRef str() As String)

@@ -1,0 +1,4 @@
+' SKELETON: declarations only; a later issue writes the behaviour.
+Public Class frm_Flags
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+' SKELETON: declarations only; a later issue writes the behaviour.
+Public Class frm_Monitor_Main
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+' SKELETON: declarations only; a later issue writes the behaviour.
+Public Class frm_Share
+    Inherits Form
+End Class
