@@ -108,8 +108,8 @@ Public Class SnubberORWaveform1055
             If _WaveformPeriod < _NominalWaveformFirstActivatedEdgeTime Then
                 _NominalWaveformFirstActivatedEdgeTime = PositionToTime(OriginalFirstActivatedEdgePosition)
             End If
-            If _WaveformPeriod < _WaveformSecondDeactivatedEdgeTime Then
-                _WaveformSecondDeactivatedEdgeTime = PositionToTime(OriginalFirstDeactivatedEdgePosition)
+            If _WaveformPeriod < _WaveformFirstDeactivatedEdgeTime Then
+                _WaveformFirstDeactivatedEdgeTime = PositionToTime(OriginalFirstDeactivatedEdgePosition)
             End If
             updateWaveform()
         End Set
@@ -644,7 +644,7 @@ Public Class SnubberORWaveform1055
 
                     Dim SecondPulse_First_Activated_Edge_Negative_Modulation_Point_Set As PointF() = GenerateModulatedPoints(_WaveformSecondActivatedEdgeTime, CBool(IIf(WaveformActivatedEdgeType = EdgeType.RISING, True, False)), _EffectiveFirstActivatedEdgeNegativeModulation, ModulationPolarity.NEGATIVE)
                     Dim SecondPulse_Second_Activated_Edge_Negative_Modulation_Point_Set As PointF() = GenerateModulatedPoints(_WaveformSecondActivatedEdgeTime + _WaveformPeriod, CBool(IIf(WaveformActivatedEdgeType = EdgeType.RISING, True, False)), _EffectiveFirstActivatedEdgeNegativeModulation, ModulationPolarity.NEGATIVE)
-                    Dim SecondPulse_Third_Activated_Edge_Negative_Modulation_Point_Set As PointF() = GenerateModulatedPoints(_WaveformSecondActivatedEdgeTime + _WaveformPeriod * 2, CBool(IIf(WaveformActivatedEdgeType = EdgeType.RISING, True, False)), _EffectiveFirstActivatedEdgeNegativeModulation, ModulationPolarity.POSITIVE)
+                    Dim SecondPulse_Third_Activated_Edge_Negative_Modulation_Point_Set As PointF() = GenerateModulatedPoints(_WaveformSecondActivatedEdgeTime + _WaveformPeriod * 2, CBool(IIf(WaveformActivatedEdgeType = EdgeType.RISING, True, False)), _EffectiveFirstActivatedEdgeNegativeModulation, ModulationPolarity.NEGATIVE)
 
                     Dim SecondPulse_First_Deactivated_Edge_Positive_Modulation_Point_Set As PointF() = GenerateModulatedPoints(_WaveformSecondDeactivatedEdgeTime, CBool(IIf(WaveformDeactivatedEdgeType = EdgeType.RISING, True, False)), _EffectiveFirstDeactivatedEdgePositiveModulation, ModulationPolarity.POSITIVE)
                     Dim SecondPulse_Second_Deactivated_Edge_Positive_Modulation_Point_Set As PointF() = GenerateModulatedPoints(_WaveformSecondDeactivatedEdgeTime + _WaveformPeriod, CBool(IIf(WaveformDeactivatedEdgeType = EdgeType.RISING, True, False)), _EffectiveFirstDeactivatedEdgePositiveModulation, ModulationPolarity.POSITIVE)

@@ -60,14 +60,12 @@ Public Class SyncWaveform1055
         Set(value As Double)
 
             ' don't allow negative period to be set
-            If value < 0 Then _WaveformPeriod = 0 Else _WaveformPeriod = value
-
             ' calculate rising edge time from period and index
             Dim newIndex As Integer = SyncDelayIndex
             If value < 0 Then _WaveformPeriod = 0 Else _WaveformPeriod = value
 
             ' assign new value to waveform time of rising edge
-            _WaveformRisingEdgeTime = SyncDelayIndex / 16 * _WaveformPeriod
+            _WaveformRisingEdgeTime = newIndex / 16 * _WaveformPeriod
 
             ' The falling edge is half a period from the rising edge, kept within 0 to one period.
             ' With period 5, rising 1.25 gives falling 3.75, and rising 3.75 gives 1.25.

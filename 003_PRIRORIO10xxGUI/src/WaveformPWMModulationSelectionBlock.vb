@@ -342,7 +342,7 @@ Public Class WaveformPWMModulationSelectionBlock
     ''' passed on is the child selector that changed, not this block, so listeners can tell which
     ''' channel it was.
     ''' </summary>
-    Private Sub PWMModulationSelectionCheckChanged_Handler(sender As Object, e As EventArgs) Handles OUTA_PWMModulation.SelectionCheckedChanged, OUTB_PWMModulation.SelectionCheckedChanged, OUTC_PWMModulation.SelectionCheckedChanged, OUTD_PWMModulation.SelectionCheckedChanged, SR1_PWMModulation.SelectionCheckedChanged, SR2_PWMModulation.SelectionCheckedChanged
+    Private Sub PWMModulationSelectionCheckChanged_Handler(sender As Object, e As EventArgs) Handles OUTA_PWMModulation.SelectionCheckedChanged, OUTB_PWMModulation.SelectionCheckedChanged, OUTC_PWMModulation.SelectionCheckedChanged, OUTD_PWMModulation.SelectionCheckedChanged, SR1_PWMModulation.SelectionCheckedChanged, SR2_PWMModulation.SelectionCheckedChanged, AUX_PWMModulation.SelectionCheckedChanged
         RaiseEvent SelectionCheckedChanged(sender, e)
     End Sub
 End Class
