@@ -60,7 +60,7 @@ Partial Class WaveformPWMModulationSelection
         Me.cmbx_RisingEdgePolarity.Font = New System.Drawing.Font("Microsoft YaHei", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmbx_RisingEdgePolarity.FormattingEnabled = True
         Me.cmbx_RisingEdgePolarity.Items.AddRange(New Object() {"Positive", "Negative"})
-        Me.cmbx_RisingEdgePolarity.Location = New System.Drawing.Point(230, 3)
+        Me.cmbx_RisingEdgePolarity.Location = New System.Drawing.Point(215, 3)
         Me.cmbx_RisingEdgePolarity.Name = "cmbx_RisingEdgePolarity"
         Me.cmbx_RisingEdgePolarity.Size = New System.Drawing.Size(90, 24)
         Me.cmbx_RisingEdgePolarity.TabIndex = 1
@@ -73,7 +73,7 @@ Partial Class WaveformPWMModulationSelection
         Me.cmbx_FallingEdgePolarity.Font = New System.Drawing.Font("Microsoft YaHei", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmbx_FallingEdgePolarity.FormattingEnabled = True
         Me.cmbx_FallingEdgePolarity.Items.AddRange(New Object() {"Positive", "Negative"})
-        Me.cmbx_FallingEdgePolarity.Location = New System.Drawing.Point(230, 29)
+        Me.cmbx_FallingEdgePolarity.Location = New System.Drawing.Point(215, 29)
         Me.cmbx_FallingEdgePolarity.Name = "cmbx_FallingEdgePolarity"
         Me.cmbx_FallingEdgePolarity.Size = New System.Drawing.Size(90, 24)
         Me.cmbx_FallingEdgePolarity.TabIndex = 3
