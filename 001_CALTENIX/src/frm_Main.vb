@@ -1,6 +1,7 @@
 Public Class frm_Main
     Private Sub frm_Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Scan = True
+        Close_Aardvark()
     End Sub
     Protected Overrides Sub OnResizeBegin(ByVal e As System.EventArgs)
         ' Paired with ResumeLayout in OnResizeEnd, so layout stays suspended while the user drags.
