@@ -48,6 +48,8 @@ Partial Class frm_Registers
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.ckbx_ContRead = New System.Windows.Forms.CheckBox()
         Me.btn_Close = New System.Windows.Forms.Button()
+        Me.bits_High = New CALTENIX.bit_8_array()
+        Me.bits_Low = New CALTENIX.bit_8_array()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.pctbx_desc = New System.Windows.Forms.PictureBox()
@@ -246,6 +248,22 @@ Partial Class frm_Registers
         Me.lbl_lblDataBin.TabIndex = 31
         Me.lbl_lblDataBin.Text = "Binary :"
         '
+        'bits_High
+        '
+        Me.bits_High.BackColor = System.Drawing.Color.Transparent
+        Me.bits_High.Location = New System.Drawing.Point(697, 90)
+        Me.bits_High.Name = "bits_High"
+        Me.bits_High.Size = New System.Drawing.Size(215, 46)
+        Me.bits_High.TabIndex = 67
+        '
+        'bits_Low
+        '
+        Me.bits_Low.BackColor = System.Drawing.Color.Transparent
+        Me.bits_Low.Location = New System.Drawing.Point(697, 90)
+        Me.bits_Low.Name = "bits_Low"
+        Me.bits_Low.Size = New System.Drawing.Size(215, 46)
+        Me.bits_Low.TabIndex = 68
+        '
         'lbl_lblDataDec
         '
         Me.lbl_lblDataDec.AutoSize = True
@@ -349,6 +367,8 @@ Partial Class frm_Registers
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
         Me.ClientSize = New System.Drawing.Size(1000, 524)
+        Me.Controls.Add(Me.bits_Low)
+        Me.Controls.Add(Me.bits_High)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.btn_Close)
@@ -410,5 +430,7 @@ Partial Class frm_Registers
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents pctbx_desc As System.Windows.Forms.PictureBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents bits_High As CALTENIX.bit_8_array
+    Friend WithEvents bits_Low As CALTENIX.bit_8_array
 
 End Class

@@ -43,7 +43,7 @@ Public Class frm_Registers
         ' Reg(regadd, 4) names the description image, and New Bitmap throws if that file is
         ' missing.
         ImagePath = Application.StartupPath & "\Restricted\Registers\Images\" + Reg(regadd, 4) + ".png"
-        pctbx_desc.Image = New Bitmap(ImagePath)
+        pctbx_desc.Image = New Bitmap(ImagePath.Replace("\", IO.Path.DirectorySeparatorChar))
 
         lbl_CmdName.Text = Reg(regadd, 0)             'command name
         Select Case Reg(regadd, 1)
@@ -111,11 +111,16 @@ Public Class frm_Registers
         Else
             Val_Type = 40
         End If
+        ' A 2-byte register shows its high byte above the low byte.
         Select Case Reg(regadd, 2)
             Case "2"
-
+                bits_High.Visible = lbl_lblDataBin.Visible
+                bits_Low.Top = 136
             Case "1"
+                bits_High.Visible = False
+                bits_Low.Top = 90
         End Select
+        bits_Low.Visible = lbl_lblDataBin.Visible
     End Sub
 
     Private Sub Get_Data(ByVal regadd As Integer)
@@ -151,8 +156,25 @@ Public Class frm_Registers
         If txbx_DataDec.Text <> "" Then
             If Val(txbx_DataDec.Text) < 65536 Then
                 txbx_DataHex.Text = Hex(Val(txbx_DataDec.Text))
+                Show_Bits(Val(txbx_DataDec.Text))
             End If
         End If
+    End Sub
+
+    ' bit_8_array takes one "0"/"1" per bit, bit 0 first.
+    Private Sub Show_Bits(ByVal value As Integer)
+        Dim low(7) As String, high(7) As String
+        For i As Integer = 0 To 7
+            low(i) = (value >> i) And 1
+            high(i) = (value >> (i + 8)) And 1
+        Next
+        bits_Low.SetBitsToOutput(low)
+        bits_High.SetBitsToOutput(high)
+    End Sub
+
+    ' A clicked bit has already flipped; the boxes take the new value.
+    Private Sub bits_Clicked() Handles bits_Low.bit_8_arrayClicked, bits_High.bit_8_arrayClicked
+        txbx_DataDec.Text = bits_High.BinToDec() * 256 + bits_Low.BinToDec()
     End Sub
 
     Private Sub btn_Read_Click(sender As System.Object, e As System.EventArgs) Handles btn_Read.Click
