@@ -6,38 +6,8 @@ Imports TotalPhase
 ' adapter stand-in's chips (AARDVARK_CHIPS) and once in Simulation Mode; then the I2C field rules
 ' and the scan's branches.
 Public Class ChipIoTests
-    Private Shared startText As String
+    Inherits ProgramRun
     Private Shared ReadOnly Modes As String() = {"50", ""}
-
-    Private Shared Sub Pump(ByVal done As Func(Of Boolean))
-        Dim t As Date = Now.AddSeconds(20)
-        Do Until done() OrElse Now > t
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
-
-    ' Application.StartupPath is the folder of the process's first argument, here the SDK's test
-    ' host; point it at this folder, where the program's data files are copied.
-    Private Declare Function mono_runtime_set_main_args Lib "__Internal" (ByVal argc As Integer, ByVal argv As String()) As Integer
-
-    Private Shared Sub Start()
-        If startText IsNot Nothing Then Return
-        mono_runtime_set_main_args(1, {IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CALTENIX.exe")})
-        Environment.SetEnvironmentVariable("AARDVARK_CHIPS", Nothing)
-        MyProject.Forms.frm_Main.Show()
-        Pump(Function() Not first_dev_scan And Not dev_scan)
-        startText = MyProject.Forms.frm_Link.lbl_SimMd.Text
-    End Sub
-
-    ' As the link panel's Scan button does.
-    Private Shared Sub Rescan(ByVal chips As String)
-        Start()
-        Environment.SetEnvironmentVariable("AARDVARK_CHIPS", chips)
-        MyProject.Forms.frm_Link.btn_Scan.PerformClick()
-        Pump(Function() Not dev_scan)
-        Selected_ID = 0
-    End Sub
 
     ' As a click on the register list does.
     Private Shared Sub Pick(ByVal w As frm_Registers, ByVal text As String)
