@@ -113,12 +113,12 @@ Partial Module md_Conversion
         'Modulation High Limit
         Get_Val("ModH", id)
         'Value written to the register
-        Mod_Nom(1, id) = 50 + ModH(2, id)
+        Mod_Nom(1, id) = 50 + ModH(1, id)
 
         'Modulation Low Limit
         Get_Val("ModL", id)
         'Value written to the register
-        Mod_Nom(2, id) = 50 - ModL(2, id)
+        Mod_Nom(2, id) = 50 - ModL(1, id)
 
     End Sub
 
