@@ -25,12 +25,12 @@ Partial Public Class halfwave_rectifier_clickable
         Me.OnClick(e)
     End Sub
 
-    Private Sub initializePopupValues() Handles Me.Click
+    Private Sub initializePopupValues()
         ' Index order 0 primary, 1 secondary, 2 resistance must match the indices read in
         ' updateValues.
-        popup.Value(0, False) = Me.PrimarySide
-        popup.Value(1, False) = Me.SecondarySide
-        popup.Value(2, False) = Me.Resistance
+        popup.Value(0, True) = Me.PrimarySide
+        popup.Value(1, True) = Me.SecondarySide
+        popup.Value(2, True) = Me.Resistance
     End Sub
 
     '' show popup menu

@@ -5,8 +5,7 @@ Public Class opamp_input_popup
         Me.InitializeComponent()
         Me.InitializeControls()
         Me.editState()
-        ' This comes after editState because editState replaces opamp, and only the new instance
-        ' is added.
+        ' editState places the controls; they are added once, here.
         Me.Controls.AddRange(New Control() {Me.title, Me.combo, Me.opamp})
         CType(Me.opamp, System.ComponentModel.ISupportInitialize).BeginInit()
     End Sub
@@ -60,7 +59,6 @@ Public Class opamp_input_popup
                 RemoveHandler Me.combo.SelectedIndexChanged, AddressOf dropdownChange
                 AddHandler Me.combo.SelectedIndexChanged, AddressOf dropdownChange
                 bmp = My.Resources.Resources.ResourceManager.GetObject("opampinput")
-                Me.opamp = New System.Windows.Forms.PictureBox()
                 With Me.opamp
                     .BackgroundImage = bmp
                     .BackgroundImageLayout = ImageLayout.None

@@ -176,12 +176,12 @@ Partial Public Class resistor_capacitor_circuit
     ''' </summary>
     Private Sub initializePopupValues()
         popup.setCapacitorsInParallel(CapacitorsInParallel, True)
-        popup.Value(0, Capacitance(0)) = True
-        popup.Value(1, Capacitance(1)) = True
-        popup.Value(2, Resistance(0)) = True
-        popup.Value(3, Capacitance(2)) = True
-        popup.Value(4, Resistance(1)) = True
-        popup.Value(5, Capacitance(3)) = True
+        popup.Value(0, True) = Capacitance(0)
+        popup.Value(1, True) = Capacitance(1)
+        popup.Value(2, True) = Resistance(0)
+        popup.Value(3, True) = Capacitance(2)
+        popup.Value(4, True) = Resistance(1)
+        popup.Value(5, True) = Capacitance(3)
     End Sub
     Private Sub openPopup() Handles MyBase.Click
         initializePopupValues()
