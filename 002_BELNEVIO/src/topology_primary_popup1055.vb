@@ -9,7 +9,7 @@ Public Class topology_primary_popup1055
     Private WithEvents PrimaryTopology As New ComboBox With {.Name = "PrimaryTopology"}
     Private WithEvents SecondaryTopology As New ComboBox With {.Name = "SecondaryTopology"}
     Private WithEvents InputVoltage As New component_label With {.Name = "InputVoltage", .ComponentName = "Input Voltage", .Unit = "V"}
-    Private WithEvents Exit_button1 As New exit_button With {.Text = "X", .FlatStyle = FlatStyle.Flat, .Size = New Size(24, 24)}
+    Private WithEvents Exit_button1 As New exit_button With {.Name = "Exit_button1", .Text = "X", .FlatStyle = FlatStyle.Flat, .Size = New Size(24, 24)}
     Private combos() As ComboBox
     Private _initialize As Boolean = False
 

@@ -35,7 +35,8 @@ Public Class transformer_clickable
 
     Protected Overrides Sub OnResize(ByVal e As EventArgs)
         MyBase.OnResize(e)
-        hover.Size = Me.Size
+        ' transformer's designer resizes before this class has made its overlay
+        If hover IsNot Nothing Then hover.Size = Me.Size
     End Sub
 
     ' show the popup with the current turns; loading them is not reported as an edit
