@@ -24,7 +24,9 @@ Public Class Box
         back.BackColor = Color.Transparent
         back.BorderStyle = BorderStyle.FixedSingle
         Controls.Add(back)
-        Labels = 1
+        ' Three lines to start with, so a derived box (box_clickable) can take the clicks of all of
+        ' them in its constructor; the designer then sets the counts it needs.
+        Labels = 3
         Dropdowns = 1
     End Sub
 
