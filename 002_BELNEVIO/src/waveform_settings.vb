@@ -229,9 +229,10 @@ Public Class waveform_settings
     ' an arrow from the edge in the direction the edge is moved
     Private Sub drawMark(ByVal g As Graphics, ByVal x As Single, ByVal direction As Integer, ByVal y As Single, ByVal c As Color)
         If direction = 0 Then Return
-        Using p As New Pen(c, 2)
-            p.EndCap = Drawing2D.LineCap.ArrowAnchor
-            g.DrawLine(p, x, y, x + 14 * Math.Sign(direction), y)
+        Dim tip As Single = x + 14 * Math.Sign(direction)
+        Using p As New Pen(c, 2), b As New SolidBrush(c)
+            g.DrawLine(p, x, y, tip, y)
+            g.FillPolygon(b, {New PointF(tip + 3 * Math.Sign(direction), y), New PointF(tip - 3 * Math.Sign(direction), y - 4), New PointF(tip - 3 * Math.Sign(direction), y + 4)})
         End Using
     End Sub
 
