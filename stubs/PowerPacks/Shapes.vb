@@ -6,7 +6,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
     Public MustInherit Class Shape
         Inherits System.ComponentModel.Component
 
-        Friend Container As ShapeContainer
+        Friend Holder As ShapeContainer
         Private _visible As Boolean = True
         Private _borderColor As Color = SystemColors.WindowText
         Private _borderWidth As Integer = 1
@@ -45,14 +45,14 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Property
 
         Public Sub BringToFront()
-            If Container Is Nothing Then Return
-            Container.Shapes.Remove(Me)
-            Container.Shapes.Add(Me)
+            If Holder Is Nothing Then Return
+            Holder.Shapes.Remove(Me)
+            Holder.Shapes.Add(Me)
             Changed()
         End Sub
 
         Protected Sub Changed()
-            If Container IsNot Nothing Then Container.Redraw()
+            If Holder IsNot Nothing Then Holder.Redraw()
         End Sub
 
         Friend MustOverride Sub Draw(ByVal g As Graphics)
@@ -120,7 +120,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Sub
 
         Public Overloads Sub Add(ByVal s As Shape)
-            s.Container = owner
+            s.Holder = owner
             MyBase.Add(s)
             owner.Redraw()
         End Sub
