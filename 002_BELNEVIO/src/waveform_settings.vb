@@ -48,7 +48,6 @@ Public Class waveform_settings
             boxes(i).Bounds = New Rectangle(562, 6 + 26 * i, 74, 20)
             Controls.Add(boxes(i))
         Next
-        Title = "OUT"
         Color = Color.DodgerBlue
     End Sub
 
