@@ -48,9 +48,9 @@ Public Class frm_Win_Navi
                 For Each window As Form In Me.MdiParent.MdiChildren
                     ' The last entry is the most recently added window that is still open.
                     If window.Text = WinNameList(WinNameList.Count - 1) Then
-                        ' Other_Window is True only while Select runs.
+                        ' Other_Window is True only while Activate runs.
                         Other_Window = True
-                        window.Select()
+                        window.Activate()
                         Other_Window = False
                     End If
                 Next
@@ -71,8 +71,8 @@ Public Class frm_Win_Navi
                 ElseIf Win.Text.Contains("Trim") Then
                     Open_Window("Setup", Global_ID)
                 End If
-                ' Select comes after Open_Window, so the clicked window ends up active.
-                Win.Select()
+                ' Activate comes after Open_Window, so the clicked window ends up active.
+                Win.Activate()
                 Other_Window = False
             End If
         Next

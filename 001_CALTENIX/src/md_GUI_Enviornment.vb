@@ -136,7 +136,7 @@ Module md_GUI_Enviornment
                     ' first match, so every child with that title is selected.
                     If frm.Text = window_Title Then 'if find the window ' Select it'
                         Open = True
-                        frm.Select()
+                        frm.Activate()
                     End If
                 Next
                 'Open a new window
