@@ -182,37 +182,57 @@ Partial Public Class frm_Filter
     Public Sub Plot_LC_Mag()
         Dim Exponent, Freq As Single
         Dim Index As Integer = 1
+        Dim Points As New List(Of PointF)
         For Exponent = 1 To 6 Step 0.04F
             Freq = CSng(Math.Pow(10, Exponent))
-            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 Then Index += 1
+            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 Then
+                Points.Add(New PointF(Log_2_X(Exponent) + 70, db_2_Y(LC_Mag_Array(Index)) + 60))
+                Index += 1
+            End If
         Next
+        Draw_Curve(Points, ckbx_LCG.ForeColor)
     End Sub
 
     Public Sub Plot_Loop_Mag()
         Dim Exponent, Freq As Single
         Dim Index As Integer = 1
+        Dim Points As New List(Of PointF)
         For Exponent = 1 To 6 Step 0.04F
             Freq = CSng(Math.Pow(10, Exponent))
-            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 * 0.9 Then Index += 1
+            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 * 0.9 Then
+                Points.Add(New PointF(Log_2_X(Exponent) + 70, db_2_Y(LC_Mag_Array(Index) + FB_Mag_Array(Index) + Digital_Mag(Freq)) + 60))
+                Index += 1
+            End If
         Next
+        Draw_Curve(Points, ckbx_FLG.ForeColor)
     End Sub
 
     Public Sub Plot_LC_Phase()
         Dim Exponent, Freq As Single
         Dim Index As Integer = 1
+        Dim Points As New List(Of PointF)
         For Exponent = 1 To 6 Step 0.04F
             Freq = CSng(Math.Pow(10, Exponent))
-            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 Then Index += 1
+            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 Then
+                Points.Add(New PointF(Log_2_X(Exponent) + 70, deg_2_Y(LC_Phase_Array(Index)) + 60))
+                Index += 1
+            End If
         Next
+        Draw_Curve(Points, ckbx_LCP.ForeColor)
     End Sub
 
     Public Sub Plot_Loop_Phase()
         Dim Exponent, Freq As Single
         Dim Index As Integer = 1
+        Dim Points As New List(Of PointF)
         For Exponent = 1 To 6 Step 0.04F
             Freq = CSng(Math.Pow(10, Exponent))
-            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 Then Index += 1
+            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 Then
+                Points.Add(New PointF(Log_2_X(Exponent) + 70, deg_2_Y(LC_Phase_Array(Index) + FB_Phase_Array(Index) + Digital_Phase(Freq)) + 60))
+                Index += 1
+            End If
         Next
+        Draw_Curve(Points, ckbx_FLP.ForeColor)
     End Sub
 
     Private Sub frm_Filter_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -220,6 +240,10 @@ Partial Public Class frm_Filter
         ' Me.Name holds the board index. CInt throws if the name is not numeric.
         md_Declarations.Selected_ID = CInt(Me.Name)
         Form_Refresh()
+    End Sub
+
+    Private Sub frm_Filter_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        If Plot_Image IsNot Nothing Then e.Graphics.DrawImage(Plot_Image, 0, 0)
     End Sub
 
     Private Sub frm_Filter_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -236,7 +260,8 @@ Partial Public Class frm_Filter
     End Sub
 
     Public Sub Form_Refresh()
-        Get_Values()
+        ' Changes not yet applied stay as they are; the device is read again once they are applied.
+        If Not Variable_Change Then Get_Values()
         cmb_Copy.Items.Clear()
         Dim Update_Rate As Integer
 
@@ -300,6 +325,13 @@ Partial Public Class frm_Filter
 
     Private Sub Refresh_Plots()
         Digital_Init_Cal()
+        ' The checked curves are drawn afresh on a copy of the grid, which Grid_Setup draws at load.
+        If Grid_Image IsNot Nothing Then
+            Plot_Image = New Bitmap(Grid_Image)
+            Plot_Graphics = Graphics.FromImage(Plot_Image)
+            Plot_Graphics.SetClip(New Rectangle(70, 60, 741, 441))
+            Plot_Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        End If
         If ckbx_DP.Checked Then Plot_Digital_Phase()
         If ckbx_FG.Checked Then Plot_FB_Mag()
         If ckbx_FP.Checked Then Plot_FB_Phase()
@@ -308,7 +340,13 @@ Partial Public Class frm_Filter
         If ckbx_FLP.Checked Then Plot_Loop_Phase()
         If ckbx_FLG.Checked Then Plot_Loop_Mag()
         If ckbx_DG.Checked Then
+            Plot_Digital_Mag()
         Else
+        End If
+        If Plot_Graphics IsNot Nothing Then
+            Plot_Graphics.Dispose()
+            Plot_Graphics = Nothing
+            Invalidate()
         End If
         ' Margins are computed whether or not any trace is checked.
         GetLoopFilterPhaseMargin()
@@ -457,12 +495,9 @@ Partial Public Class frm_Filter
         Else
             ' Mode 0 is Normal, 1 is Light Load, and any other value is Soft Start.
             If MsgBox("Filter Settings for " & IIf(CDbl(FilterMode) = 0, "Normal Mode", IIf(CDbl(FilterMode) = 1, "Light Load Mode", "Soft Start")) & " are Invald, Load Default Settings?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                md_Declarations.LFGain(CInt(FilterMode), CInt(Me.Name)) = md_Conversion.Reg_2_LFGain(7, CInt(Me.Name))
-                md_Declarations.ZeroFreq(CInt(FilterMode), CInt(Me.Name)) = md_Conversion.Reg_2_Freq(207, CInt(Me.Name))
-                md_Declarations.PoleFreq(CInt(FilterMode), CInt(Me.Name)) = md_Conversion.Reg_2_Freq(119, CInt(Me.Name))
-                ' Zero and pole must be written first, because the HF gain default is derived from
-                ' them.
-                md_Declarations.HFGain(CInt(FilterMode), CInt(Me.Name)) = md_Conversion.Reg_2_HFGain(23, CInt(Me.Name), md_Declarations.ZeroFreq(CInt(FilterMode), CInt(Me.Name)), md_Declarations.PoleFreq(CInt(FilterMode), CInt(Me.Name)))
+                ' The default register codes (LF gain 7, zero 207, pole 119, HF gain 23) are what
+                ' Apply writes; the values in Hz and dB are derived from them as Get_Val reads them.
+                Set_Filter_Regs(7, 207, 119, 23)
                 ' The defaults are validated again. If they also fail, the prompt repeats.
                 Setup_P_Z()
                 ' This marks pending changes and switches the Apply button image.
@@ -479,8 +514,38 @@ Partial Public Class frm_Filter
 
     Private Sub Grid_Setup()
         Dim Grid_Index As Integer
+        Dim Value As Integer
+        Dim Y As Single
+        Grid_Image = New Bitmap(ClientSize.Width, ClientSize.Height)
+        Dim G As Graphics = Graphics.FromImage(Grid_Image)
+        Dim Grid_Pen As New Pen(Color.Gainsboro)
+        Dim Decade_Pen As New Pen(Color.DarkGray)
+        Dim Label_Brush As New SolidBrush(Color.Black)
+
+        ' The plot spans 10 Hz (x = 70) to 1 MHz (x = 810) and y = 60 to 500.
+        G.FillRectangle(Brushes.White, 70, 60, 740, 440)
         For Grid_Index = 1 To 46
+            ' Every ninth line (10, 100 Hz, ... 1 MHz) starts a decade and is labelled.
+            If Grid_Index Mod 9 = 1 Then
+                G.DrawLine(Decade_Pen, Grid_Num_2_X(Grid_Index), 60, Grid_Num_2_X(Grid_Index), 500)
+                Value = CInt(Math.Pow(10, (Grid_Index - 1) \ 9 + 1))
+                G.DrawString(If(Value < 1000, CStr(Value), If(Value < 1000000, CStr(Value / 1000) & "k", "1M")), Font, Label_Brush, Grid_Num_2_X(Grid_Index) - 10, 503)
+            Else
+                G.DrawLine(Grid_Pen, Grid_Num_2_X(Grid_Index), 60, Grid_Num_2_X(Grid_Index), 500)
+            End If
         Next
+        ' Gain lines every 20 dB on the left scale, phase every 90 deg on the right scale.
+        For Value = 80 To -60 Step -20
+            Y = db_2_Y(Value) + 60
+            G.DrawLine(If(Value = 0, Decade_Pen, Grid_Pen), 70, Y, 810, Y)
+            G.DrawString(CStr(Value) & " dB", Font, Label_Brush, 22, Y - 7)
+        Next
+        For Value = 90 To -270 Step -90
+            Y = deg_2_Y(Value) + 60
+            G.DrawString(CStr(Value) & Chr(176), Font, Label_Brush, 812, Y - 7)
+        Next
+        G.DrawRectangle(Decade_Pen, 70, 60, 740, 440)
+        G.Dispose()
     End Sub
 
     Public Function Grid_Num_2_X(ByVal Num As Integer) As Single

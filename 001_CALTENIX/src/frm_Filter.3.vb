@@ -19,6 +19,7 @@ Partial Public Class frm_Filter
                     ' Applying clears Variable_Change, so closing afterwards raises no second
                     ' prompt.
                     Call Apply_Changes()
+                    frm_Win_Navi.Del_Win(Me.Text)
 
                     If frm_Main.ActiveMdiChild.Name <> Me.Name Then
                         Me.Select()
@@ -65,35 +66,35 @@ Partial Public Class frm_Filter
     ''' The plot checkboxes only redraw and change no stored value, so they leave Variable_Change as
     ''' it is.
     ''' </summary>
-    Private Sub ckbx_DP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckbx_DP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbx_DP.CheckedChanged
         Call Refresh_Plots()
     End Sub
 
-    Private Sub ckbx_LCG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-        Call Refresh_Plots()
-
-    End Sub
-
-    Private Sub ckbx_LCP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckbx_LCG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbx_LCG.CheckedChanged
 
         Call Refresh_Plots()
 
     End Sub
 
-    Private Sub ckbx_FG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckbx_LCP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbx_LCP.CheckedChanged
 
         Call Refresh_Plots()
 
     End Sub
 
-    Private Sub ckbx_FP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckbx_FG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbx_FG.CheckedChanged
 
         Call Refresh_Plots()
 
     End Sub
 
-    Private Sub ckbx_FLG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckbx_FP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbx_FP.CheckedChanged
+
+        Call Refresh_Plots()
+
+    End Sub
+
+    Private Sub ckbx_FLG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbx_FLG.CheckedChanged
 
         Call Refresh_Plots()
 
@@ -105,13 +106,13 @@ Partial Public Class frm_Filter
 
     End Sub
 
-    Private Sub ckbx_DG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckbx_DG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbx_DG.CheckedChanged
 
         Call Refresh_Plots()
 
     End Sub
 
-    Private Sub btn_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Apply.Click
         Call Apply_Changes()
     End Sub
 
@@ -153,7 +154,7 @@ Partial Public Class frm_Filter
 
     End Sub
 
-    Private Sub rdbtn_FilterMode3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rdbtn_FilterMode3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbtn_FilterMode3.CheckedChanged
 
         If FilterMode = 2 Then Exit Sub
 
@@ -176,7 +177,7 @@ Partial Public Class frm_Filter
     ''' number. From mode 0, index 0 gives 1 and index 1 gives 2. From mode 1 they give 0 and 2.
     ''' From mode 2 they give 0 and 1.
     ''' </summary>
-    Private Sub btn_Copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Copy.Click
         Dim i As Integer
 
         Select Case FilterMode

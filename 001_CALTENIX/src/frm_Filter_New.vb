@@ -160,7 +160,60 @@ Partial Public Class frm_Filter_New
         End Try
     End Sub
 
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+    Private Sub frm_Filter_New_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        md_GUI_Enviornment.Label_Refresh(Text)
+        ' Me.Name holds the board index, as in every device window.
+        md_Declarations.Selected_ID = CInt(Me.Name)
+    End Sub
+
+    Private Sub frm_Filter_New_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The device values frm_Filter.Get_Values reads; the resonant model needs the mode first.
+        md_Conversion.Get_Val("SwitchFreq", CInt(Me.Name))
+        md_Conversion.Get_Val("Res_Mode", CInt(Me.Name))
+        md_Conversion.Get_Val("Filter", CInt(Me.Name))
+        md_Conversion.Get_Val("MNFreq", CInt(Me.Name))
+        If md_Declarations.Res_Mode(CInt(Me.Name)) Then Res_LC_Init_Calc()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the LC arrays from the resonant model Res_LC_Init_Calc leaves (NumX0..6 over DemX0..6
+    ''' plus s⁷), on the sweeps frm_Filter uses: index 0 and 1 at 10 Hz, then 10^1..10^6 in steps of
+    ''' 0.04 below the switching frequency; the second arrays 10^0.001..10^6 in steps of 0.01.
+    ''' </summary>
     Private Sub Fill_LC_Array()
+        Dim Exponent As Single
+        Dim Exponent2 As Double
+        Dim Freq As Double
+        Dim Index As Integer = 1
+        Res_LC_Cal(10, LC_Mag_Array(0), LC_Phase_Array(0))
+        For Exponent = 1 To 6 Step 0.04F
+            Freq = Math.Pow(10, Exponent)
+            If Freq < md_Declarations.SwitchFreq_Val(CInt(Me.Name)) * 1000 Then
+                Res_LC_Cal(Freq, LC_Mag_Array(Index), LC_Phase_Array(Index))
+                Index += 1
+            End If
+        Next
+        Index = 0
+        For Exponent2 = 0.001 To 6 Step 0.01
+            Res_LC_Cal(Math.Pow(10, Exponent2), LC_Mag_Array2(Index), LC_Phase_Array2(Index))
+            Index += 1
+        Next
+    End Sub
+
+    Private Sub Res_LC_Cal(ByVal freq As Double, ByRef Mag As Double, ByRef Phase As Double)
+        ' At s = jω the even powers go to the real part with alternating signs, the odd powers to
+        ' the imaginary part, as frm_Filter.LC_Cal does in resonant mode.
+        Dim Omega As Double = 2 * Math.PI * freq
+        LCREN = -(NumX6 * Omega ^ 6 - NumX4 * Omega ^ 4 + NumX2 * Omega ^ 2 - NumX0)
+        LCIMN = NumX5 * Omega ^ 5 - NumX3 * Omega ^ 3 + NumX1 * Omega
+        LCRED = -(DemX6 * Omega ^ 6 - DemX4 * Omega ^ 4 + DemX2 * Omega ^ 2 - DemX0)
+        LCIMD = DemX5 * Omega ^ 5 - Omega ^ 7 - DemX3 * Omega ^ 3 + DemX1 * Omega
+        Mag = 20 * (Math.Log10(Math.Sqrt(LCREN ^ 2 + LCIMN ^ 2)) - Math.Log10(Math.Sqrt(LCRED ^ 2 + LCIMD ^ 2)))
+        ' Each angle is taken in 0..360 before the difference, as frm_Filter.LC_Phase does.
+        Dim Num_Angle As Double = Math.Atan2(LCIMN, LCREN) * 180 / Math.PI
+        If Num_Angle < 0 Then Num_Angle += 360
+        Dim Den_Angle As Double = Math.Atan2(LCIMD, LCRED) * 180 / Math.PI
+        If Den_Angle < 0 Then Den_Angle += 360
+        Phase = Num_Angle - Den_Angle
     End Sub
 End Class

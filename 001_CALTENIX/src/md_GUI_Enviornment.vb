@@ -278,7 +278,7 @@ Module md_GUI_Enviornment
                 Next
                 'Open a new window
                 If Open = False Then
-                    Dim New_Win = New frm_Filter_New
+                    Dim New_Win = New frm_Filter
                     New_Win.MdiParent = frm_Main
                     New_Win.Text = window_Title
                     ' set the name to the New_Win = id
