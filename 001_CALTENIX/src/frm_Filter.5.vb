@@ -146,7 +146,7 @@ Partial Public Class frm_Filter
 
         Dim Mode As Integer = CInt(FilterMode)
         Dim Marker_Freq() As Single = {100, md_Declarations.ZeroFreq(Mode, CInt(Me.Name)), md_Declarations.PoleFreq(Mode, CInt(Me.Name)), md_Declarations.SwitchFreq_F(CInt(Me.Name)) * 1000 / 2}
-        Dim Marker_Text() As String = {"LF Gain " & Math.Round(md_Declarations.LFGain(Mode, CInt(Me.Name)), 1) & " dB", "Zero " & Math.Round(Marker_Freq(1) / 1000, 2) & " KHz", "Pole " & Math.Round(Marker_Freq(2) / 1000, 2) & " KHz", "HF Gain " & Math.Round(md_Declarations.HFGain(Mode, CInt(Me.Name)), 1) & " dB"}
+        Dim Marker_Text() As String = {"LF Gain " & Math.Round(md_Declarations.LFGain(Mode, CInt(Me.Name)), 1) & " dB @ 10 Hz", "Zero " & Math.Round(Marker_Freq(1) / 1000, 2) & " KHz", "Pole " & Math.Round(Marker_Freq(2) / 1000, 2) & " KHz", "HF Gain " & Math.Round(md_Declarations.HFGain(Mode, CInt(Me.Name)), 1) & " dB"}
         Dim i As Integer
         If Plot_Graphics Is Nothing Then Exit Sub
         For i = 0 To 3
