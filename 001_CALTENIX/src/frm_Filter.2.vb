@@ -327,6 +327,7 @@ Partial Public Class frm_Filter
         Digital_Init_Cal()
         ' The checked curves are drawn afresh on a copy of the grid, which Grid_Setup draws at load.
         If Grid_Image IsNot Nothing Then
+            If Plot_Image IsNot Nothing Then Plot_Image.Dispose()
             Plot_Image = New Bitmap(Grid_Image)
             Plot_Graphics = Graphics.FromImage(Plot_Image)
             Plot_Graphics.SetClip(New Rectangle(70, 60, 741, 441))

@@ -38,12 +38,14 @@ Public Class FilterTests
 
     Private Shared Function Red_Pixels(ByVal w As frm_Filter) As Integer
         Dim bmp As Bitmap = GetType(frm_Filter).GetField("Plot_Image", Flags).GetValue(w)
+        Dim n As Integer
         For x = 70 To 810 Step 2
             For y = 60 To 500
                 Dim c As Color = bmp.GetPixel(x, y)
-                If c.R > 200 And c.G < 90 And c.B < 90 Then Red_Pixels += 1
+                If c.R > 200 And c.G < 90 And c.B < 90 Then n += 1
             Next
         Next
+        Return n
     End Function
 
     Private Shared Sub Close(ByVal w As frm_Filter)
