@@ -52,9 +52,8 @@ Public Class LC_stage_popup
     End Sub
 
     Private Sub Exit_button1_Click(sender As Object, e As System.EventArgs) Handles Exit_button1.Click
-        ' The form is hidden, not closed, so it and its entered values stay alive for the next
-        ' time it is shown.
-        Me.Hide()
+        ' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
+        Me.Close()
     End Sub
 
     'Subroutine to adjust the second LC stage (if options selected)

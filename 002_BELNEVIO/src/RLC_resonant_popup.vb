@@ -66,7 +66,7 @@ Public Class RLC_resonant_popup
 
 #Region "Exit Button"
     Private Sub Exit_button1_Click(sender As Object, e As EventArgs) Handles Exit_button1.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 #End Region
 

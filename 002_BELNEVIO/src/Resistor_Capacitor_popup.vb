@@ -125,10 +125,10 @@ Public Class resistor_capacitor_popup
     End Sub
 
     ''' <summary>
-    ''' Hidden rather than closed so the same instance and its values can be shown again.
+    ''' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
     ''' </summary>
     Private Sub Exit_button1_Click(sender As System.Object, e As System.EventArgs) Handles Exit_button1.Click
-        Me.Hide()
+        Me.Close()
     End Sub
     Protected Overrides ReadOnly Property CreateParams As CreateParams
         Get

@@ -52,8 +52,8 @@ Public Class halfwave_rectifier_popup
     End Sub
 
     Private Sub Exit_button1_Click(sender As Object, e As EventArgs) Handles Exit_button1.Click
-        ' Hides rather than closes, so the same instance can be shown again.
-        Hide()
+        ' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
+        Close()
     End Sub
 
     Protected Overrides ReadOnly Property CreateParams As System.Windows.Forms.CreateParams

@@ -38,8 +38,8 @@ Public Class inductor_popup
     End Sub
 
     Private Sub Exit_button1_Click(sender As Object, e As System.EventArgs) Handles Exit_button1.Click
-        ' Hidden, not closed, so the same instance can be shown again.
-        Me.Hide()
+        ' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
+        Me.Close()
     End Sub
 
     Public Event inductanceChanged(sender As Object, e As EventArgs)

@@ -54,7 +54,7 @@ Public Class load_current_popup
     End Sub
 
     Private Sub Exit_button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Exit_button1.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
 

@@ -70,8 +70,8 @@ Public Class opamp_input_popup
     End Sub
 
     Private Sub exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Exit_button1.Click
-        ' Hiding keeps the instance, so get_Val and index still work afterwards.
-        Me.Hide()
+        ' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
+        Me.Close()
     End Sub
 
     Protected Overrides Sub OnPaintBackground(ByVal e As System.Windows.Forms.PaintEventArgs)

@@ -79,8 +79,8 @@ Public Class resistor_divider_popup
 
     'exit button handler
     Private Sub Exit_button1_Click(sender As Object, e As EventArgs) Handles Exit_button1.Click
-        ' Hiding ends ShowDialog without disposing the form, so it can be shown again.
-        Hide()
+        ' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
+        Close()
     End Sub
 
     Protected Overrides ReadOnly Property CreateParams() As CreateParams

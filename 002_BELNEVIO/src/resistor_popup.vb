@@ -26,8 +26,8 @@ Public Class resistor_popup
     End Sub
 
     Private Sub Exit_button1_Click(sender As Object, e As EventArgs) Handles Exit_button1.Click
-        ' Hides rather than closes, so the same instance and its value can be shown again.
-        Me.Hide()
+        ' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
+        Me.Close()
     End Sub
 
     Public Event resistanceChanged(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -89,8 +89,8 @@ Public Class sense_resistor_popup
     Public Event valueEdited(ByVal sender As Object, ByVal e As EventArgs)
 
     Private Sub Exit_button1_Click(sender As Object, e As EventArgs) Handles Exit_button1.Click
-        ' Hiding ends ShowDialog and keeps this instance, so the owning control can show it again.
-        Me.Hide()
+        ' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
+        Me.Close()
     End Sub
 #End Region
 #Region "Don't Touch Me"

@@ -75,7 +75,7 @@ Public Class topology_primary_popup
     End Sub
 
     Private Sub Exit_button1_Click(sender As Object, e As EventArgs) Handles Exit_button1.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Protected Overrides Sub OnPaintBackground(ByVal e As PaintEventArgs)

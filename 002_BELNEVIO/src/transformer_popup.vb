@@ -91,9 +91,8 @@ Public Class transformer_popup
     End Property
 
     Private Sub Exit_button1_Click(sender As Object, e As EventArgs) Handles Exit_button1.Click
-        ' Hidden rather than closed, so the form and its values stay available for the owner to
-        ' show again.
-        Me.Hide()
+        ' A form shown with ShowDialog is only hidden by Close, not disposed, so the same instance and its values can be shown again.
+        Me.Close()
 
     End Sub
 

@@ -45,6 +45,8 @@ Module UI
         AddHandler popup.VisibleChanged, shown
         ClickOn(c)
         Assert.False(popup.Visible)
+        ' The host takes input again once the popup is gone.
+        Assert.True(c.FindForm().Enabled)
         If failure IsNot Nothing Then Throw New Exception("edit failed", failure)
     End Sub
 
