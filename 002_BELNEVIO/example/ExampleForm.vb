@@ -5,7 +5,7 @@
 Public Class ExampleForm
     Inherits Form
 
-    Private ReadOnly flow As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
+    Private ReadOnly area As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}
 
     Public Shared Sub Main()
         Application.EnableVisualStyles()
@@ -15,7 +15,7 @@ Public Class ExampleForm
     Public Sub New()
         Text = "BELNEVIO example"
         Size = New Size(1250, 900)
-        Controls.Add(flow)
+        Controls.Add(area)
 
         Dim board As New board_topology
         AddHandler board.topologyUpdated, Sub(s, e) Log("board_topology.topologyUpdated", s, board, "Topology", "SecondaryType", "MainPWM", "InputVoltage", "PrimarySide", "SecondarySide", "LC_Inductance", "LC_Capacitance", "ESR_Inductance", "ESR_Capacitance", "EnableSecondStage", "Resistance", "RLC_Inductance", "RLC_Capacitance", "RLC_Resistance", "Resonant_Resistance", "PhaseShift_Inductance")
@@ -91,7 +91,26 @@ Public Class ExampleForm
         Dim cell As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .WrapContents = False, .BorderStyle = BorderStyle.FixedSingle}
         cell.Controls.Add(New Label With {.Text = caption, .AutoSize = True})
         cell.Controls.Add(c)
-        flow.Controls.Add(cell)
+        area.Controls.Add(cell)
+    End Sub
+
+    ''' <summary>
+    ''' Sizes the cells and sets them in rows once their controls have their final sizes, so a
+    ''' control that later hides or resizes moves no other.
+    ''' </summary>
+    Private Sub ArrangeCells() Handles Me.Shown
+        Dim x, y, rowHeight As Integer
+        For Each cell As Control In area.Controls
+            cell.Size = cell.PreferredSize
+            If x > 0 AndAlso x + cell.Width > area.ClientSize.Width - SystemInformation.VerticalScrollBarWidth Then
+                x = 0
+                y += rowHeight + 6
+                rowHeight = 0
+            End If
+            cell.Location = New Point(x, y)
+            x += cell.Width + 6
+            rowHeight = Math.Max(rowHeight, cell.Height)
+        Next
     End Sub
 
     ''' <summary>Writes one event line: the sender's name and the named properties of the control.</summary>
