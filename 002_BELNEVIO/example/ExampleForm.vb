@@ -79,11 +79,6 @@ Public Class ExampleForm
                               board.setFirstLoad()
                               board1055.setFirstLoad()
                           End Sub
-        ' Mono leaves this form disabled when a popup shown with ShowDialog hides instead of
-        ' closing; enable it again once no popup is showing.
-        AddHandler Application.Idle, Sub()
-                                         If Not Enabled AndAlso Application.OpenForms.Cast(Of Form).All(Function(f) f Is Me OrElse Not f.Visible) Then Enabled = True
-                                     End Sub
     End Sub
 
     ''' <summary>Puts a control on the form under a caption naming it.</summary>
