@@ -40,6 +40,24 @@ Partial Public Class frm_PWM
             Pwm_general1.set_dropdowns(3, Str(k * 5) & "ns")
         Next k
     End Sub
+
+    ''' <summary>
+    ''' The modulation limit choices, one per ModH register value 0 to 127, in us at the frequency
+    ''' that regulates (AUX with "Regulate with AUX", else the switching frequency) and halved in
+    ''' full bridge. ModH(1) is kept while the list is refilled, since clearing it deselects.
+    ''' </summary>
+    Private Sub Setup_Mod_Cmb()
+        Dim k As Integer
+        Dim reg As Integer = ModH(1, Me.Name)
+        Dim freq As Single = IIf(RegAux(Me.Name), AuxFreq_Val(Me.Name), SwitchFreq_Val(Me.Name))
+        Pwm_general1.clearItems(2)
+        For k = 0 To 127
+            Pwm_general1.set_dropdowns(2, CStr(Math.Round(Mod_Conversion(k, freq) / IIf(Full_Bridge(Me.Name), 2, 1), 3)))
+        Next k
+        ModH(1, Me.Name) = reg
+        Pwm_general1.set_initial(2, reg)
+        Setup_Mod()
+    End Sub
     Public Sub Setup_Mod()
 
 
@@ -115,6 +133,71 @@ Partial Public Class frm_PWM
         Variable_Change = False
         Apply.OriginalButtonColor = SystemColors.HotTrack
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows the values read (or the preset) in the controls. The edge positions are taken from
+    ''' the times first, because a frequency dropdown that changes turns them back into times.
+    ''' The modulation and VSB blocks report nothing while they are filled.
+    ''' </summary>
+    Private Sub Win_Setup()
+        Dim i As Integer
+        Dim T()(,) As Single = {OUTA_T, OUTB_T, OUTC_T, OUTD_T, SR1_T, SR2_T}
+        Dim X()(,) As Single = {OUTA_X, OUTB_X, OUTC_X, OUTD_X, SR1_X, SR2_X}
+        Modulation_Block1.set_initialReading(True)
+        VsB_Block1.set_initialReading(True)
+
+        For i = 0 To 5
+            X(i)(0, Me.Name) = Time_2_X(T(i)(0, Me.Name))
+            X(i)(1, Me.Name) = Time_2_X(T(i)(1, Me.Name))
+        Next
+        OUTAUX_X(0, Me.Name) = AuxTime_2_X(OUTAUX_T(0, Me.Name))
+        OUTAUX_X(1, Me.Name) = AuxTime_2_X(OUTAUX_T(1, Me.Name))
+        Pwm_general1.set_initial(0, SwitchFreq_Reg(Me.Name))
+        Pwm_general1.set_initial(1, AuxFreq_Reg(Me.Name))
+        Pwm_general1.set_initial(3, SR_Delay(Me.Name))
+        Pwm_general1.Check(0) = Full_Bridge(Me.Name)
+        Pwm_general1.Check(1) = PulseSkip(Me.Name)
+        Pwm_general1.Check(2) = PulseSkipZ(Me.Name)
+        Pwm_general1.Check(3) = RegAux(Me.Name)
+
+        ' Edge 2 x i is the rise and 2 x i + 1 the fall of output i. Enable alone is the positive
+        ' box (mark 1) and enable with sign the negative box (mark -1), as modsChanged and
+        ' VSBChanged store them.
+        Waveform_block1.Period = 1000 / SwitchFreq_Val(Me.Name)
+        For i = 0 To 5
+            Waveform_block1.getWave(i).TR = T(i)(0, Me.Name)
+            Waveform_block1.getWave(i).TF = T(i)(1, Me.Name)
+            Waveform_block1.getWave(i).Enabled = Not PWMD(i, Me.Name)
+            Waveform_block1.ModRise(i) = IIf(ModE(2 * i, Me.Name), IIf(ModS(2 * i, Me.Name), -1, 1), 0)
+            Waveform_block1.ModFall(i) = IIf(ModE(2 * i + 1, Me.Name), IIf(ModS(2 * i + 1, Me.Name), -1, 1), 0)
+            Waveform_block1.VSBRise(i) = IIf(VSBE(2 * i, Me.Name), IIf(VSBS(2 * i, Me.Name), -1, 1), 0)
+            Waveform_block1.VSBFall(i) = IIf(VSBE(2 * i + 1, Me.Name), IIf(VSBS(2 * i + 1, Me.Name), -1, 1), 0)
+            Modulation_Block1.TRpos(i) = ModE(2 * i, Me.Name) And Not ModS(2 * i, Me.Name)
+            Modulation_Block1.TRneg(i) = ModE(2 * i, Me.Name) And ModS(2 * i, Me.Name)
+            Modulation_Block1.TFpos(i) = ModE(2 * i + 1, Me.Name) And Not ModS(2 * i + 1, Me.Name)
+            Modulation_Block1.TFneg(i) = ModE(2 * i + 1, Me.Name) And ModS(2 * i + 1, Me.Name)
+            VsB_Block1.VSRpos(i) = VSBE(2 * i, Me.Name) And Not VSBS(2 * i, Me.Name)
+            VsB_Block1.VSRneg(i) = VSBE(2 * i, Me.Name) And VSBS(2 * i, Me.Name)
+            VsB_Block1.VSFpos(i) = VSBE(2 * i + 1, Me.Name) And Not VSBS(2 * i + 1, Me.Name)
+            VsB_Block1.VSFneg(i) = VSBE(2 * i + 1, Me.Name) And VSBS(2 * i + 1, Me.Name)
+            If ModE(2 * i, Me.Name) Then VsB_Block1.Enable_VSBR(i) Else VsB_Block1.Disable_VSBR(i)
+            If ModE(2 * i + 1, Me.Name) Then VsB_Block1.Enable_VSBF(i) Else VsB_Block1.Disable_VSBF(i)
+        Next
+
+        ' The AUX boxes report each change, so both edges are taken before any box is set.
+        Dim aux() As Boolean = {ModE(12, Me.Name) And Not ModS(12, Me.Name), ModE(12, Me.Name) And ModS(12, Me.Name), _
+                                ModE(13, Me.Name) And Not ModS(13, Me.Name), ModE(13, Me.Name) And ModS(13, Me.Name)}
+        Modulation_settings1.set_TRpos(aux(0))
+        Modulation_settings1.set_TRneg(aux(1))
+        Modulation_settings1.set_TFpos(aux(2))
+        Modulation_settings1.set_TFneg(aux(3))
+        Waveform_settings1.Enabled = Not PWMD(6, Me.Name)
+        Reg_Aux()
+        Setup_Mod_Cmb()
+
+        Modulation_Block1.set_initialReading(False)
+        VsB_Block1.set_initialReading(False)
     End Sub
 
     ''' <summary>
@@ -196,6 +279,47 @@ Partial Public Class frm_PWM
                     Me.Close()
             End Select
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes every setting of the window in the order Get_Values reads them, then latches them
+    ''' with Go PWM. The first failed write stops the sequence.
+    ''' </summary>
+    Public Sub Apply_Changes()
+        If Not Set_Val("SwitchFreq", Me.Name) Then Exit Sub
+        If Not Set_Val("AuxFreq", Me.Name) Then Exit Sub
+        If Not Set_Val("Full Bridge", Me.Name) Then Exit Sub
+        If Not Set_Val("ModH", Me.Name) Then Exit Sub
+        If Not Set_Val("ModE", Me.Name) Then Exit Sub
+        If Not Set_Val("ModS", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTA_R", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTA_F", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTB_R", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTB_F", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTC_R", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTC_F", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTD_R", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTD_F", Me.Name) Then Exit Sub
+        If Not Set_Val("SR1_R", Me.Name) Then Exit Sub
+        If Not Set_Val("SR1_F", Me.Name) Then Exit Sub
+        If Not Set_Val("SR2_R", Me.Name) Then Exit Sub
+        If Not Set_Val("SR2_F", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTAUX_R", Me.Name) Then Exit Sub
+        If Not Set_Val("OUTAUX_F", Me.Name) Then Exit Sub
+        If Not Set_Val("PWMD", Me.Name) Then Exit Sub
+        If Not Set_Val("Pulse Skip", Me.Name) Then Exit Sub
+        If Not Set_Val("Pulse Skip0", Me.Name) Then Exit Sub
+        If Not Set_Val("Reg Aux", Me.Name) Then Exit Sub
+        If Not Set_Val("VS Mod", Me.Name) Then Exit Sub
+        If Not Set_Val("VS Enable", Me.Name) Then Exit Sub
+        If Not Set_Val("SR Delay", Me.Name) Then Exit Sub
+        Set_Val("Go PWM", Me.Name)
+    End Sub
+
+    Private Sub Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Apply.Click
+        Apply_Changes()
+        Variable_Change = False
+        Apply.OriginalButtonColor = SystemColors.HotTrack
     End Sub
 
     ''' <summary>

@@ -94,4 +94,57 @@ Partial Public Class frm_PWM
         End Select
     End Sub 'Checks if these cases are true. when the checkchanged property is raised.
 
+    ''' <summary>
+    ''' The dropdowns of the general settings. A new switching or AUX frequency keeps each edge at
+    ''' its place in the period (its X), so the edge times follow the period, and the modulation
+    ''' limit is worked out again when that frequency regulates.
+    ''' </summary>
+    Private Sub DropdownChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Pwm_general1.indexChanged
+        Dim i As Integer
+        Dim T()(,) As Single = {OUTA_T, OUTB_T, OUTC_T, OUTD_T, SR1_T, SR2_T}
+        Dim X()(,) As Single = {OUTA_X, OUTB_X, OUTC_X, OUTD_X, SR1_X, SR2_X}
+        Select Case sender.Name
+            Case "PWM_Freq"
+                SwitchFreq_Reg(Me.Name) = sender.SelectedIndex
+                SwitchFreq_Val(Me.Name) = SF_Conversion(sender.SelectedIndex, Me.Name)
+                Waveform_block1.Period = 1000 / SwitchFreq_Val(Me.Name)
+                For i = 0 To 5
+                    T(i)(0, Me.Name) = X_2_Time(X(i)(0, Me.Name))
+                    T(i)(1, Me.Name) = X_2_Time(X(i)(1, Me.Name))
+                    Waveform_block1.getWave(i).TR = T(i)(0, Me.Name)
+                    Waveform_block1.getWave(i).TF = T(i)(1, Me.Name)
+                Next
+                If Not RegAux(Me.Name) Then Setup_Mod_Cmb()
+                Setup_Label("SF")
+            Case "Aux_Freq"
+                AuxFreq_Reg(Me.Name) = sender.SelectedIndex
+                AuxFreq_Val(Me.Name) = AF_Conversion(sender.SelectedIndex)
+                OUTAUX_T(0, Me.Name) = X_2_AuxTime(OUTAUX_X(0, Me.Name))
+                OUTAUX_T(1, Me.Name) = X_2_AuxTime(OUTAUX_X(1, Me.Name))
+                Reg_Aux()
+                If RegAux(Me.Name) Then Setup_Mod_Cmb()
+                Setup_Label("ASF")
+            Case "ModH"
+                ModH(1, Me.Name) = sender.SelectedIndex
+                Setup_Mod()
+            Case "delay"
+                ' 5 ns steps, so the index is the register value.
+                SR_Delay(Me.Name) = sender.SelectedIndex
+                Variable_Change = True
+                Apply.OriginalButtonColor = Color.Maroon
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Draws the AUX row again from its times and modulation flags (edges 12 and 13) at the AUX
+    ''' period, after "Regulate with AUX" or the AUX frequency changes.
+    ''' </summary>
+    Private Sub Reg_Aux()
+        Waveform_settings1.Period = 1000 / AuxFreq_Val(Me.Name)
+        Waveform_settings1.TR = OUTAUX_T(0, Me.Name)
+        Waveform_settings1.TF = OUTAUX_T(1, Me.Name)
+        Waveform_settings1.ModulationRise = IIf(ModE(12, Me.Name), IIf(ModS(12, Me.Name), -1, 1), 0)
+        Waveform_settings1.ModulationFall = IIf(ModE(13, Me.Name), IIf(ModS(13, Me.Name), -1, 1), 0)
+    End Sub
+
 End Class

@@ -327,4 +327,27 @@ Partial Public Class frm_PWM
 
     End Sub
 
+    ''' <summary>
+    ''' The AUX modulation boxes, edges 12 (rise) and 13 (fall), with the rule of modsChanged: one
+    ''' box alone enables modulation in its direction, both or neither disable it. Only the edge
+    ''' whose box changed is worked out, so Win_Setup can set the boxes one by one.
+    ''' </summary>
+    Private Sub auxModChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Modulation_settings1.ModulationChanged
+        Dim pos, neg As Boolean
+        If sender.Name = "TR_pos" Or sender.Name = "TR_neg" Then
+            pos = CBool(Modulation_settings1.get_TRpos())
+            neg = CBool(Modulation_settings1.get_TRneg())
+            ModE(12, Me.Name) = pos Xor neg
+            ModS(12, Me.Name) = neg And Not pos
+        Else
+            pos = CBool(Modulation_settings1.get_TFpos())
+            neg = CBool(Modulation_settings1.get_TFneg())
+            ModE(13, Me.Name) = pos Xor neg
+            ModS(13, Me.Name) = neg And Not pos
+        End If
+        Waveform_settings1.ModulationRise = IIf(ModE(12, Me.Name), IIf(ModS(12, Me.Name), -1, 1), 0)
+        Waveform_settings1.ModulationFall = IIf(ModE(13, Me.Name), IIf(ModS(13, Me.Name), -1, 1), 0)
+        Setup_Mods("OUTAUX")
+    End Sub
+
 End Class

@@ -110,15 +110,4 @@ Partial Public Class frm_PWM
     End Property
 
 
-    ' SKELETON: declarations only; a later issue writes the behaviour.
-    Private Sub Win_Setup()
-    End Sub
-    Public Sub Apply_Changes()
-    End Sub
-    Private Sub Topology_Settings()
-    End Sub
-    Private Sub Setup_Mod_Cmb()
-    End Sub
-    Private Sub Reg_Aux()
-    End Sub
 End Class

@@ -526,6 +526,7 @@ Public Class frm_PWM_Res
             Select Case MessageBox.Show("The settings you have changed have not been applied to the GUI, Apply Settings now?", "Warning", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 Case Windows.Forms.DialogResult.Yes
                     Apply_Changes()
+                    frm_Win_Navi.Del_Win(Text)
                     If frm_Main.ActiveMdiChild.Name <> Name Then MyBase.Select()
                     Me.Close()
                 Case Windows.Forms.DialogResult.No
