@@ -4,6 +4,8 @@ Partial Public Class frm_PWM
     Inherits System.Windows.Forms.Form
 
     Private Sub RadioButton_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pwm_general1.ButtonChanged
+        ' Both radio buttons report the switch; only the one now checked acts.
+        If Not sender.Checked Then Exit Sub
         ' The first option reloads values with Get_Values and never shows the unapplied-edits
         ' prompt.
         If Pwm_general1.RadioCheck(0) = True Then

@@ -34,7 +34,7 @@ Partial Public Class frm_PWM
     End Sub
 
     ''' <summary>
-    ''' Rise and fall modes map as 0 to neither box, 1 to positive only, and -1 to both boxes. Any
+    ''' Rise and fall modes map as 0 to neither box, 1 to positive only, -1 to negative only. Any
     ''' other value leaves that output's boxes unchanged. Indices 0 to 5 cover six outputs.
     ''' </summary>
     Private Sub copyModChecks() Handles Waveform_copy1.CopyClicked
@@ -46,7 +46,7 @@ Partial Public Class frm_PWM
                 Modulation_Block1.TRpos(i) = True
                 Modulation_Block1.TRneg(i) = False
             ElseIf Waveform_block1.getWave(i).ModulationRise = -1 Then
-                Modulation_Block1.TRpos(i) = True
+                Modulation_Block1.TRpos(i) = False
                 Modulation_Block1.TRneg(i) = True
             End If
         Next
@@ -59,7 +59,7 @@ Partial Public Class frm_PWM
                 Modulation_Block1.TFpos(i) = True
                 Modulation_Block1.TFneg(i) = False
             ElseIf Waveform_block1.getWave(i).ModulationFall = -1 Then
-                Modulation_Block1.TFpos(i) = True
+                Modulation_Block1.TFpos(i) = False
                 Modulation_Block1.TFneg(i) = True
             End If
         Next

@@ -356,7 +356,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "PWM SR Res"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: PWM & SR Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: PWM & SR Settings (Res)"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
