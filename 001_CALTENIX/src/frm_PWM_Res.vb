@@ -45,9 +45,9 @@ Public Class frm_PWM_Res
             ' The 63 entries hold threshold registers 1 to 63, so index i stores register i + 1.
             cmb_BM.Items.Insert(ctr_fm, Math.Round(md_Conversion.BM_Freq_Conversion(ctr_fm + 1 + md_Declarations.MXFreq_Reg(Name) * 16), 1))     ' * 16 because default clock is MXFreq*16
         Next
-        ' Burst_Mode(1) must be between 1 and 63, or the item lookup throws. Clearing and
+        ' Burst_Mode(1) must be between 1 and 63, or the selection throws. Clearing and
         ' reselecting here raises cmb_BM's handler, which marks the settings as changed.
-        cmb_BM.Text = cmb_BM.Items(md_Declarations.Burst_Mode(1, Name) - 1)
+        cmb_BM.SelectedIndex = md_Declarations.Burst_Mode(1, Name) - 1
     End Sub
 
     Private Sub rdbtn_Device_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbtn_Device.CheckedChanged
