@@ -40,7 +40,7 @@ Public Class frm_CRC
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim strr As String
         strr = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-        LoadBoard.InitialDirectory = strr + "\Contoso Electronics\CALTENIX\Register Settings"
+        LoadBoard.InitialDirectory = strr + "\DortaTor Inc\CALTENIX\Register Settings"
         LoadBoard.FileName = ""
         LoadBoard.Filter = "Register Setup File |*.46r"
         LoadBoard.ShowDialog()

@@ -169,7 +169,7 @@ Public Class frm_Link
         is_OK = Get_Val("Check EEPROM", Selected_ID)    ' Lock Status
         If Flags4(7, Selected_ID) = 1 Then
             is_OK = Set_Val("Upload EEPROM", Selected_ID)   ' Upload
-            is_OK = Get_Val("Lock EEPROM", Selected_ID)
+            is_OK = Set_Val("Lock EEPROM", Selected_ID)
             ' The icon changes only when the upload branch runs.
             btn_EEPROM.BackgroundImage = frm_Main.imlst_EEPROM.Images(1)
         End If

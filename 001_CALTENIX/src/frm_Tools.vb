@@ -37,7 +37,7 @@ Public Class frm_Tools
     Private Sub btn_SaveBoard_Click(sender As System.Object, e As System.EventArgs) Handles btn_SaveBoard.Click
         Dim name As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
-        SaveBoard.InitialDirectory = name & "\Example Corp\CALTENIX\Board Settings"
+        SaveBoard.InitialDirectory = name & "\DortaTor Inc\CALTENIX\Board Settings"
         ' Clearing FileName before ShowDialog makes a cancelled dialog leave "", which the check
         ' after it relies on to skip the save.
         SaveBoard.FileName = ""
@@ -56,7 +56,7 @@ Public Class frm_Tools
 
         Dim name As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
-        LoadBoard.InitialDirectory = name & "\Example Corp\CALTENIX\Board Settings"
+        LoadBoard.InitialDirectory = name & "\DortaTor Inc\CALTENIX\Board Settings"
         LoadBoard.FileName = ""
         LoadBoard.Filter = "Board Setup File |*.46b"
         LoadBoard.ShowDialog()
@@ -70,7 +70,7 @@ Public Class frm_Tools
     Private Sub btn_SaveReg_Click(sender As System.Object, e As System.EventArgs) Handles btn_SaveReg.Click
         Dim name As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
-        SaveBoard.InitialDirectory = name & "\Example Corp\CALTENIX\Register Settings"
+        SaveBoard.InitialDirectory = name & "\DortaTor Inc\CALTENIX\Register Settings"
         SaveBoard.FileName = ""
         SaveBoard.Filter = "Register Setup File |*.46r"
         SaveBoard.FilterIndex = 1
@@ -85,7 +85,7 @@ Public Class frm_Tools
     Private Sub btn_LoadReg_Click(sender As System.Object, e As System.EventArgs) Handles btn_LoadReg.Click
         Dim name As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
-        LoadBoard.InitialDirectory = name & "\Example Corp\CALTENIX\Register Settings"
+        LoadBoard.InitialDirectory = name & "\DortaTor Inc\CALTENIX\Register Settings"
         LoadBoard.FileName = ""
         LoadBoard.Filter = "Register Setup File |*.46r"
         LoadBoard.ShowDialog()

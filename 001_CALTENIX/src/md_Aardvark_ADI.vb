@@ -66,6 +66,8 @@ Module md_Aardvark_ADI
         If Simulation_Mode Then
             ' The trim key (89h) reads back 1 once unlocked with FFh; any other write locks it.
             If regadd = &H89 Then value = IIf(value = &HFF, 1, 0)
+            ' The EEPROM key (88h) likewise sets or clears "EEPROM Unlocked", bit 0 of 03h.
+            If regadd = &H88 Then Reg_Value(3, id) = (Reg_Value(3, id) And Not 1) Or IIf(value = &HFF, 1, 0)
             Reg_Value(regadd, id) = value
             Return True
         End If

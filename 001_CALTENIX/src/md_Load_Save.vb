@@ -424,7 +424,7 @@ Module md_Load_Save
         x = rHex(1) & rHex(2) & rHex(3)
         ' This checksum starts from the length, address and type bytes plus the 1, 2, 3 marker
         ' bytes, and each parameter's three bytes are added in the loop.
-        j = (&H7B + &H0 + &H8D + &H0 + 1 + 2 + 3)
+        j = (&H7E + &H0 + &H8D + &H0 + 1 + 2 + 3)
         For c = 0 To 40
             Call Mant_Exp("ME", Board(c, id), exp, m, n)
             j = j + exp + m + n
@@ -434,7 +434,7 @@ Module md_Load_Save
         j = 256 - j
         j = j And 255
 
-        sw.WriteLine(":7B" & "00" & "8D" & "00" & x & rHex(j))
+        sw.WriteLine(":7E" & "00" & "8D" & "00" & x & rHex(j))
 
 
         ' Intel hex end-of-file record.

@@ -5,7 +5,10 @@
 ' code, LSB first on the bus) and 512-byte EEPROM pages, reached through the commands md_Aardvark_ADI
 ' uses: 84h [page, addr LSB, addr MSB] sets the EEPROM address, 85h reads or programs bytes from
 ' there, send-byte 86h erases the page. Register 89h is the trim key: writing FFh reads back 1
-' (unlocked), any other value reads back 0. Everything else written reads back as written.
+' (unlocked), any other value reads back 0; register 88h is the EEPROM key: writing FFh sets bit 0
+' of register 03h ("EEPROM Unlocked"), any other value clears it. Send-byte 81h (restore factory,
+' with a stop) puts every register back to its power-on value, 0. Everything else written reads
+' back as written.
 Namespace TotalPhase
     Public Enum AardvarkStatus
         AA_OK = 0
@@ -126,7 +129,10 @@ Namespace TotalPhase
                         Dim v As Integer = data_out(1)
                         If num_bytes > 2 Then v += 256 * data_out(2)
                         If c.Pointer = &H89 Then v = If(v = &HFF, 1, 0)
+                        If c.Pointer = &H88 Then c.Regs(3) = (c.Regs(3) And Not 1) Or If(v = &HFF, 1, 0)
                         c.Regs(c.Pointer) = v
+                    ElseIf c.Pointer = &H81 And (flags And AardvarkI2cFlags.AA_I2C_NO_STOP) = 0 Then
+                        c.Regs = New Integer(255) {}
                     End If
             End Select
             Return num_bytes
