@@ -244,6 +244,7 @@ Module md_Load_Save
 
 
         tmp2(1) = ""
+        FileName = Replace(FileName, "/", "\") ' Mono's dialogs join folder and file with "/"
         tmp2 = Split(FileName, "DortaTor Inc\CALTENIX")
         Dim file2 As New System.IO.StreamReader(Application.StartupPath & "\Restricted\Board\1043.nr")
         s = file2.ReadLine
@@ -308,6 +309,7 @@ Module md_Load_Save
         temp(1) = ""
         ' A path outside that folder splits into itself alone, so only files inside it are offered
         ' as the default. temp(1) is the path relative to that folder.
+        FileName = Replace(FileName, "/", "\") ' Mono's dialogs join folder and file with "/"
         temp = Split(FileName, "DortaTor Inc\CALTENIX")
         Dim u As New System.IO.StreamReader(Application.StartupPath & "\Restricted\Board\1043.nr")
         Dim sand As String
