@@ -108,6 +108,7 @@ Module md_Load_Save
             End If
             sLine = r.ReadLine()
         Loop
+        r.Close()
         File_CRC = CRC
     End Function
     Public Sub Re_Load_Reg(id As Integer, type As String)
@@ -166,6 +167,7 @@ Module md_Load_Save
             End If
             sLine = r.ReadLine()
         Loop
+        r.Close()
         reopen = False
 
         ' For example, 3 and 58h give "..3-58h: Setup". An open Setup window is closed and
