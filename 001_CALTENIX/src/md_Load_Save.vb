@@ -108,6 +108,7 @@ Module md_Load_Save
             End If
             sLine = r.ReadLine()
         Loop
+        r.Close()
         File_CRC = CRC
     End Function
     Public Sub Re_Load_Reg(id As Integer, type As String)
@@ -166,6 +167,7 @@ Module md_Load_Save
             End If
             sLine = r.ReadLine()
         Loop
+        r.Close()
         reopen = False
 
         ' For example, 3 and 58h give "..3-58h: Setup". An open Setup window is closed and
@@ -244,6 +246,7 @@ Module md_Load_Save
 
 
         tmp2(1) = ""
+        FileName = Replace(FileName, "/", "\") ' Mono's dialogs join folder and file with "/"
         tmp2 = Split(FileName, "DortaTor Inc\CALTENIX")
         Dim file2 As New System.IO.StreamReader(Application.StartupPath & "\Restricted\Board\1043.nr")
         s = file2.ReadLine
@@ -308,6 +311,7 @@ Module md_Load_Save
         temp(1) = ""
         ' A path outside that folder splits into itself alone, so only files inside it are offered
         ' as the default. temp(1) is the path relative to that folder.
+        FileName = Replace(FileName, "/", "\") ' Mono's dialogs join folder and file with "/"
         temp = Split(FileName, "DortaTor Inc\CALTENIX")
         Dim u As New System.IO.StreamReader(Application.StartupPath & "\Restricted\Board\1043.nr")
         Dim sand As String
@@ -424,7 +428,7 @@ Module md_Load_Save
         x = rHex(1) & rHex(2) & rHex(3)
         ' This checksum starts from the length, address and type bytes plus the 1, 2, 3 marker
         ' bytes, and each parameter's three bytes are added in the loop.
-        j = (&H7B + &H0 + &H8D + &H0 + 1 + 2 + 3)
+        j = (&H7E + &H0 + &H8D + &H0 + 1 + 2 + 3)
         For c = 0 To 40
             Call Mant_Exp("ME", Board(c, id), exp, m, n)
             j = j + exp + m + n
@@ -434,7 +438,7 @@ Module md_Load_Save
         j = 256 - j
         j = j And 255
 
-        sw.WriteLine(":7B" & "00" & "8D" & "00" & x & rHex(j))
+        sw.WriteLine(":7E" & "00" & "8D" & "00" & x & rHex(j))
 
 
         ' Intel hex end-of-file record.
