@@ -425,7 +425,7 @@ Public Class frm_Adaptive
         btn_Apply.BackgroundImage = (frm_Main.imlst_Buttons.Images(1))
     End Sub
     ''' <summary>
-    ''' Writes go in a fixed order with "Go" last, and the first write that fails stops the rest.
+    ''' Writes go in a fixed order with "Go PWM" last, and the first write that fails stops the rest.
     ''' </summary>
     Public Sub Apply_Changes()
         If Set_Val("DTThresh", Me.Name) = False Then Exit Sub
@@ -433,7 +433,7 @@ Public Class frm_Adaptive
         If Set_Val("DTUpdate", Me.Name) = False Then Exit Sub
         If Set_Val("DTAvgT", Me.Name) = False Then Exit Sub
         If Set_Val("DTScale", Me.Name) = False Then Exit Sub
-        If Set_Val("Go", Me.Name) = False Then Exit Sub
+        If Set_Val("Go PWM", Me.Name) = False Then Exit Sub
     End Sub
 
     Private Sub cmb_cycles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_cycles.SelectedIndexChanged

@@ -98,7 +98,38 @@ Partial Public Class frm_OrFET
     End Property
 
 
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+    ''' <summary>
+    ''' Reads the OrFET settings and shows them. The threshold lists depend on the board, so they
+    ''' are rebuilt from the conversions, but only when they change: refilling a list clears its
+    ''' selection, and its handler would write that.
+    ''' </summary>
     Public Sub Form_Setup()
+        Dim id As Integer = CInt(Me.Name)
+        Dim i As Integer
+        Dim EList(3), FList(7) As String
+        For i = 0 To 3
+            EList(i) = EORFET_Conversion(i, id)
+        Next
+        For i = 0 To 7
+            FList(i) = FORFET_Conversion(i, id)
+        Next
+        If Not EList.SequenceEqual(cmp_OrFETEnableThreshold.setDropdowns) Then cmp_OrFETEnableThreshold.setDropdowns = EList
+        If Not FList.SequenceEqual(cmp_ReverseVoltageThreshold.setDropdowns) Then cmp_ReverseVoltageThreshold.setDropdowns = FList
+        ' Both debounces are one-bit fields; the list shows the code.
+        bx_OrFETEnableDebounce.set_dropVals(0, {"0", "1"})
+        bx_OrFETFastDebounce.set_dropVals(0, {"0", "1"})
+
+        If Get_Val("ORFET E Thresh", id) Then cmp_OrFETEnableThreshold.set_initCurr(ORFET_E_Thresh(id))
+        If Get_Val("ORFET F Thresh", id) Then cmp_ReverseVoltageThreshold.set_initCurr(ORFET_F_Thresh(id))
+        If Get_Val("ORFET Enable Deb", id) Then bx_OrFETEnableDebounce.set_drop(0, ORFET_E_Deb(id))
+        If Get_Val("Fast ORFET Deb", id) Then bx_OrFETFastDebounce.set_drop(0, ORFET_F_Deb(id))
+        ' The enable switches show the inverse of the stored bit, as their handlers store it.
+        If Get_Val("Fast ORFET Enable", id) Then sw_FastOrFETEnable.Set_state(IIf(ORFET_F_E(id) = 0, 1, 0))
+        If Get_Val("Gate ORFET Enable", id) Then sw_OrFETGateEnable.Set_state(IIf(ORFET_G_E(id) = 0, 1, 0))
+        If Get_Val("Gate Pol", id) Then sw_GatePolarity.set_state(Gate_Pol(id))
+        If Get_Val("Reverse Voltage Flag", id) Then
+            bx_CS2ReverseVoltageFlagTimingAction.popup.set_drop(0, Reverse_Voltage_F(2, id))
+            bx_CS2ReverseVoltageFlagTimingAction.popup.set_drop(1, Reverse_Voltage_F(1, id))
+        End If
     End Sub
 End Class

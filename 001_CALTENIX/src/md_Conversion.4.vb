@@ -168,6 +168,11 @@ Partial Module md_Conversion
         If reg = 0 Or reg = 8 Then Reg_2_DTCmb = 8
     End Function
     Public Function DTCmb_2_Reg(DTCMB As Integer) As Integer
+        ' The inverse of Reg_2_DTCmb: 7 down to 1 go back to registers 1 to 7, 8 gives 0 and
+        ' values above 8 pass through.
+        If DTCMB < 8 Then DTCmb_2_Reg = 8 - DTCMB
+        If DTCMB > 8 Then DTCmb_2_Reg = DTCMB
+        If DTCMB = 8 Then DTCmb_2_Reg = 0
     End Function
     Public Function DTReg_2_Time(DTCMB As Integer) As Integer
         If DTCMB < 8 Then

@@ -35,7 +35,7 @@ Public Class transformer_clickable
 
     Protected Overrides Sub OnResize(ByVal e As EventArgs)
         MyBase.OnResize(e)
-        hover.Size = Me.Size
+        If hover IsNot Nothing Then hover.Size = Me.Size
     End Sub
 
     ' show the popup with the current turns; loading them is not reported as an edit
