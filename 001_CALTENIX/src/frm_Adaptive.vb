@@ -141,8 +141,18 @@ Public Class frm_Adaptive
     Public Function Y_2_ns(ByRef val As Single) As Integer
         Y_2_ns = 8 * (1 + ADS(Me.Name)) * 5 - (val - 34) * ((1 + ADS(Me.Name)) * 5 / 28)
     End Function
+    ''' <summary>
+    ''' Reads the frequencies and PWM edges that the waveforms and the edge differences are drawn
+    ''' from, then draws them again. The first failed read stops it.
+    ''' </summary>
     Public Sub Get_Values()
-
+        If Not Get_Val("SwitchFreq", Me.Name) Then Exit Sub
+        If Not Get_Val("AuxFreq", Me.Name) Then Exit Sub
+        For Each wave As String In {"OUTA", "OUTB", "OUTC", "OUTD", "SR1", "SR2", "OUTAUX"}
+            If Not Get_Val(wave & "_R", Me.Name) Then Exit Sub
+            If Not Get_Val(wave & "_F", Me.Name) Then Exit Sub
+        Next
+        Win_Setup()
     End Sub
 
     Public Sub thresh_set(ByVal val As Single)
@@ -451,7 +461,84 @@ Public Class frm_Adaptive
         btn_Apply.BackgroundImage = (frm_Main.imlst_Buttons.Images(0))
     End Sub
 
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+    ''' <summary>
+    ''' Reads the dead-time settings, sets the two combos and draws the pointers. The scale comes
+    ''' first, because the dead-time codes are turned into ns with it.
+    ''' </summary>
     Public Sub Form_Setup()
+        If Not Get_Val("DTScale", Me.Name) Then Exit Sub
+        If Not Get_Val("DTThresh", Me.Name) Then Exit Sub
+        If Not Get_Val("DT", Me.Name) Then Exit Sub
+        If Not Get_Val("DTUpdate", Me.Name) Then Exit Sub
+        If Not Get_Val("DTAvgT", Me.Name) Then Exit Sub
+        cmb_cycles.SelectedIndex = DTUpdate(Me.Name)
+        ' The 2-bit field has a fourth code that the list does not name.
+        cmb_AvgT.SelectedIndex = IIf(AvgT(Me.Name) < cmb_AvgT.Items.Count, AvgT(Me.Name), -1)
+        Variable_Change = False
+        btn_Apply.BackgroundImage = (frm_Main.imlst_Buttons.Images(1))
+        Invalidate()
     End Sub
+
+#Region "Pointers"
+    ' Pointer being dragged: 1 to 14 is a dead-time edge, 15 the threshold, 0 none.
+    Dim Drag As Integer
+    ' The 14 edge columns share the threshold's span, X 303 to 714; rows follow Update_Pointer,
+    ' step p at Y = 34 + 28 p.
+    Private Function Edge_X(ByVal edge As Integer) As Single
+        Edge_X = 303 + edge * 411 / 13
+    End Function
+
+    Private Sub frm_Adaptive_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
+        Drag = 0
+        If e.Y > 470 And e.X > 295 And e.X < 722 Then
+            Drag = 15
+        ElseIf e.Y > 48 And e.Y < 468 Then
+            Dim edge As Integer = Math.Round((e.X - 303) * 13 / 411)
+            If edge >= 0 And edge <= 13 And Math.Abs(e.X - Edge_X(edge)) < 12 Then Drag = edge + 1
+        End If
+        frm_Adaptive_MouseMove(sender, e)
+    End Sub
+
+    Private Sub frm_Adaptive_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+        If e.Button <> MouseButtons.Left Or Drag = 0 Then Exit Sub
+        If Drag = 15 Then
+            thresh_set(e.X)
+        Else
+            Update_Pointer(Drag.ToString, e.Y)
+        End If
+        Invalidate()
+    End Sub
+
+    Private Sub frm_Adaptive_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
+        Drag = 0
+    End Sub
+
+    Private Sub frm_Adaptive_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
+        Dim g As Graphics = e.Graphics
+        Dim f As New Font("Microsoft Tai Le", 7.5!)
+        Dim waves() As String = {"OUTA", "OUTB", "OUTC", "OUTD", "SR1", "SR2", "AUX"}
+        Dim k, y As Integer
+        Dim x As Single
+
+        g.DrawString("Dead Time", f, Brushes.Black, 240, 20)
+        For k = 1 To 15
+            y = 34 + 28 * k
+            g.DrawLine(IIf(k = 8, Pens.Gray, Pens.Gainsboro), 295, y, 722, y)
+            g.DrawString(DTCmb_2_Time(k, Me.Name) & " ns", f, Brushes.Gray, 240, y - 7)
+        Next
+        For k = 0 To 13
+            x = Edge_X(k)
+            y = 34 + 28 * DT(k, 1, Me.Name)
+            g.DrawLine(Pens.LightGray, x, 62, x, 454)
+            g.FillEllipse(SystemBrushes.HotTrack, x - 6, y - 6, 12, 12)
+            g.DrawString(DT(k, 0, Me.Name) & "", f, Brushes.Black, x - 8, 44)
+            g.DrawString(waves(k \ 2) & vbCrLf & IIf(k Mod 2 = 0, "R", "F"), f, Brushes.Black, x - 12, 458)
+        Next
+
+        x = 303 + DTThresh(Me.Name) * 1.611764705882353
+        g.DrawLine(Pens.Gray, 303, 496, 714, 496)
+        g.FillRectangle(SystemBrushes.HotTrack, x - 4, 488, 8, 16)
+        g.DrawString("Threshold = " & Reg_2_DTThresh(DTThresh(Me.Name), Me.Name) & " A", f, Brushes.Black, 180, 490)
+    End Sub
+#End Region
 End Class

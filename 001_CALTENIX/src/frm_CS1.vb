@@ -337,7 +337,62 @@ Public Class frm_CS1
 
     End Sub
 
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+    ' The trim lists are filled once: refilling clears the selection, and a trim handler would
+    ' write that.
+    Dim Trim_Lists As Boolean
+
+    ''' <summary>
+    ''' Reads the CS1, ACSNS, volt-second balance, feed-forward and FLAGIN settings and shows them.
+    ''' </summary>
     Public Sub Form_Setup()
+        Dim id As Integer = CInt(Me.Name)
+        Dim i As Integer
+        Dim OCPList(31), TrimList(255) As String
+
+        ' The designer's OCP list fits one board only; the limits follow this board's CS1 nominal.
+        For i = 0 To 31
+            OCPList(i) = CS1OCP_Conversion(i, id)
+        Next
+        If Not OCPList.SequenceEqual(cmp_OCPLimit.setDropdowns) Then cmp_OCPLimit.setDropdowns = OCPList
+        If Not OCPList.SequenceEqual(cmp_FastOCPLimit.setDropdowns) Then cmp_FastOCPLimit.setDropdowns = OCPList
+        If Not Trim_Lists Then
+            For i = 0 To 255
+                TrimList(i) = (i - 128).ToString
+            Next
+            trimckt_CS1.set_items(0, TrimList)
+            trimckt_ACSNS.set_items(0, TrimList)
+            Trim_Lists = True
+        End If
+
+        ' Trims are shown with a +128 offset, as the trim handlers read them.
+        If Get_Val("CS1 Trim", id) Then trimckt_CS1.value(0) = CS1Trim(id) + 128
+        If Get_Val("ACSNS Trim", id) Then trimckt_ACSNS.value(0) = ACSNSTrim(id) + 128
+        If Get_Val("CS1 F Blanking", id) Then bx_CS1FastBlanking.set_drop(0, CS1_F_Blanking(id))
+        If Get_Val("CS1 F Debounce", id) Then bx_CS1FastDebounce.set_drop(0, CS1_F_Debounce(id))
+        If Get_Val("CS1 F Timeout", id) Then bx_CS1FastTimeout.set_drop(0, CS1_F_Timeout(id))
+        If Get_Val("CS1 F Bypass", id) Then sw_CS1FastBypass.set_state(CS1_F_Bypass(id))
+        If Get_Val("CS1 OCP Limit", id) Then cmp_OCPLimit.set_initCurr(CS1_A_OCP(id))
+        If Get_Val("CS1FOCP Flag", id) Then
+            bx_CS1FastOCPFaultTimingAction.popup.set_drop(0, CS1FOCP_F(2, id))
+            bx_CS1FastOCPFaultTimingAction.popup.set_drop(1, CS1FOCP_F(1, id))
+        End If
+        ' Timing entry 0 is "Immediately" (flag bit set); entry n is debounce code n - 1 (see F21).
+        If Get_Val("CS1AOCP Flag", id) And Get_Val("CS2 A Debounce", id) Then
+            bx_CS1AccurateOCPFaultTimingAction.popup.set_drop(0, IIf(CS1AOCP_F(2, id) = 1, 0, CS2_A_Debounce(id) + 1))
+            bx_CS1AccurateOCPFaultTimingAction.popup.set_drop(1, CS1AOCP_F(1, id))
+        End If
+        If Get_Val("Flagin Flag", id) Then
+            bx_FLAGINFaultTimingAction.popup.set_drop(0, Flagin_F(2, id))
+            bx_FLAGINFaultTimingAction.popup.set_drop(1, Flagin_F(1, id))
+        End If
+        If Get_Val("Flagin Pol", id) Then sw_FlagInPolarity.set_state(Flagin_Pol(id))
+        If Get_Val("FF Enable", id) Then sw_FFEnable.Set_state(FF_Enable(id))
+        If Get_Val("FF Gain", id) Then gain_FFGain.set_initGain(FF_Gain(id))
+        If Get_Val("VSB Enable", id) Then sw_VSBEnable.Set_state(VSB_Enable(id))
+        If Get_Val("VSB Gain", id) Then gain_VSBGain.set_initGain(VSB_Gain(id))
+        If Get_Val("VSB Blanking", id) Then sw_VSBBlanking.set_state(VSB_Blanking(id))
+        If Get_Val("VSB Edge", id) Then bx_VSBEdges.set_drop(0, VSB_Edge(id))
+        If Get_Val("VSB2 Enable", id) Then sw_VSB2Enable.set_state(VSB2_Enable(id))
+        If Get_Val("Res_Mode", id) Then feed_fwd_reso_mode()
     End Sub
 End Class

@@ -405,10 +405,104 @@ Public Class frm_CS2
         End Get
     End Property
 
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+    ' The trim and averaging lists are filled once: refilling clears the selection, and a handler
+    ' would write that. The range-dependent lists are rebuilt when the range changes; List_Range is
+    ' the range they were built for (-1 before the first Form_Setup).
+    Dim Trim_Lists As Boolean
+    Dim List_Range As Integer = -1
+
+    ''' <summary>
+    ''' Reads the CS2 range, trims, OCP, load line and light-load settings and shows them.
+    ''' </summary>
     Public Sub Form_Setup()
+        Dim id As Integer = CInt(Me.Name)
+        Dim i As Integer
+        Dim TrimO(127), TrimDO(255), TrimG(63) As String
+
+        If Not Trim_Lists Then
+            ' Positions as Trim_O_DO_G reads them: offset +64, digital offset +0, gain +32.
+            For i = 0 To 255
+                If i < 128 Then TrimO(i) = (i - 64).ToString
+                TrimDO(i) = i.ToString
+                If i < 64 Then TrimG(i) = (i - 32).ToString
+            Next
+            trmckt_CS2.set_items(0, TrimO)
+            trmckt_CS2.set_items(1, TrimDO)
+            trmckt_CS2.set_items(2, TrimG)
+            ' The averaging code divides the light-load thresholds by 2 ^ code.
+            cmp_LightLoad.set_currVals(0, {"0", "1", "2", "3"})
+            Trim_Lists = True
+        End If
+
+        ' The range-dependent lists need these before they are built.
+        Get_Val("CS2 OCP Limit", id)
+        Get_Val("LLMS", id)
+        Get_Val("LLM", id)
+        Get_Val("LLMH", id)
+        If Get_Val("CS2 Nom", id) Then bx_CS2Range.set_drop(0, CS2_Nom(1, id))
+        Range_Lists()
+
+        If Get_Val("CS2 O Trim", id) Then trmckt_CS2.value(0) = CS2_O_Trim(id) + 64
+        If Get_Val("CS2 DO Trim", id) Then trmckt_CS2.value(1) = CS2_DO_Trim(id)
+        If Get_Val("CS2 G Trim", id) Then trmckt_CS2.value(2) = CS2_G_Trim(id) + 32
+        cmp_CS2AccurateOCPLimit.set_initCurr(CS2_A_OCP(id))
+        cmp_LightLoad.set_initCurr(0, LLMS(id))
+        cmp_LightLoad.set_initCurr(1, LLM(id))
+        cmp_LightLoad.set_initCurr(2, LLMH(id))
+        If Get_Val("LLD", id) Then bx_LightLightDebounce.set_drop(0, LLD(id))
+        If Get_Val("LLMD", id) Then
+            For i = 0 To 4
+                multichbx_DisableOutputs.setState(i, LLMD(i, id))
+            Next
+        End If
+        If Get_Val("Constant Current Enable", id) Then sw_CCMEnable.Set_state(Constant_Current_E(id))
+        If Get_Val("Load Line Enable", id) Then sw_LoadLineEnable.Set_state(Load_Line_E(id))
+        If Get_Val("Load Line Val", id) Then bx_LoadLineValue.set_drop(0, Load_Line_Val(id))
+        If Get_Val("Load Line SR", id) Then bx_LoadLineSlewRate.set_drop(0, Load_Line_SR(id))
+        ' Timing entry 0 is "Immediately" (flag bit set); entry n is debounce code n - 1 (see F11).
+        If Get_Val("CS2AOCP Flag", id) And Get_Val("CS2 A Debounce", id) Then
+            bx_CS2AccurateOCPFaultTimingAction.popup.set_drop(0, IIf(CS2AOCP_F(2, id) = 1, 0, CS2_A_Debounce(id) + 1))
+            bx_CS2AccurateOCPFaultTimingAction.popup.set_drop(1, CS2AOCP_F(1, id))
+        End If
     End Sub
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+
+    ''' <summary>
+    ''' Rebuilds the lists whose amperes depend on the 60/120 mV range: the accurate OCP limit, the
+    ''' light-load thresholds and the constant-current text.
+    ''' </summary>
+    Private Sub Range_Lists()
+        Dim id As Integer = CInt(Me.Name)
+        Dim i As Integer
+        Dim OCPList(255), LLMList(7), LLMHList(3) As String
+
+        If List_Range = CS2_Nom(1, id) Then Exit Sub
+        List_Range = CS2_Nom(1, id)
+        For i = 0 To 255
+            OCPList(i) = CS2OCP_Conversion(i, id)
+        Next
+        For i = 0 To 7
+            LLMList(i) = LLM_Conversion(i, id)
+        Next
+        For i = 0 To 3
+            LLMHList(i) = LLMH_Conversion(LLM(id), i, id)
+        Next
+        cmp_CS2AccurateOCPLimit.setDropdowns = OCPList
+        cmp_CS2AccurateOCPLimit.set_initCurr(CS2_A_OCP(id))
+        cmp_LightLoad.set_currVals(1, LLMList)
+        cmp_LightLoad.set_initCurr(1, LLM(id))
+        cmp_LightLoad.set_currVals(2, LLMHList)
+        cmp_LightLoad.set_initCurr(2, LLMH(id))
+        bx_ConstantCurrentMode.setTexts = New String() {bx_ConstantCurrentMode.setTexts(0), bx_ConstantCurrentMode.setTexts(1), CS2CCM_Conversion(CS2_A_OCP(id), id)}
+    End Sub
+
+    ''' <summary>
+    ''' The range box (added in New): 0 is 0 to 60 mV and 1 is 0 to 120 mV.
+    ''' </summary>
     Private Sub Range()
+        CS2_Nom(1, Me.Name) = bx_CS2Range.index(0)
+        If Set_Val("CS2 Nom", Me.Name) = False Then Exit Sub
+        ' Reading it back also sets the range in mV in CS2_Nom(0).
+        If Get_Val("CS2 Nom", Me.Name) = False Then Exit Sub
+        Range_Lists()
     End Sub
 End Class

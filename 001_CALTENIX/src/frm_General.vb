@@ -193,7 +193,63 @@ Public Class frm_General
         End Get
     End Property
 
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+    ' The trim ranges are filled once: refilling clears the selection, and the trim handler would
+    ' write that.
+    Dim Trim_Ranges As Boolean
+
+    ''' <summary>
+    ''' Reads the PSON, temperature, OTP and soft-start settings and shows them.
+    ''' </summary>
     Public Sub Form_Setup()
+        Dim id As Integer = CInt(Me.Name)
+        Dim i As Integer
+        Dim OTPList(250) As String
+
+        For i = 0 To 250
+            OTPList(i) = Temp_cmb_Conversion(i)
+        Next
+        If Not OTPList.SequenceEqual(cmp_OTPThreshold.setDropdowns) Then cmp_OTPThreshold.setDropdowns = OTPList
+        If Not Trim_Ranges Then
+            ' Positions as the trim handler reads them: RTDI Trim 0..63, RTDO Trim +256, RTD Trim
+            ' +128.
+            trmckt_RTD.set_range(1, 0, 63)
+            trmckt_RTD.set_range(2, -256, 255)
+            trmckt_RTD.set_range(3, -128, 127)
+            Trim_Ranges = True
+        End If
+
+        If Get_Val("PSON Pol", id) Then sw_PSOnPolarity.set_state(PSON_Pol(id))
+        If Get_Val("PSON SWS", id) Then sw_PSOnSWS.Set_state(PSON_SWS(id))
+        ' The stored type is the switch's args code; states 0..3 give codes 0, 2, 3, 1.
+        If Get_Val("PSON Type", id) Then sw_PSonType.set_state(Array.IndexOf(New Integer() {0, 2, 3, 1}, PSON_Type(id)))
+        If Get_Val("PSON Delay", id) Then bx_PSOnDelay.set_drop(0, PSON_Delay(id))
+
+        If Get_Val("RTDI", id) Then trmckt_RTD.set_value(0, RTDI(id))
+        If Get_Val("RTDI Trim", id) Then trmckt_RTD.set_value(1, RTDI_Trim(id))
+        If Get_Val("RTDO Trim", id) Then trmckt_RTD.set_value(2, RTDO_Trim(id) + 256)
+        If Get_Val("RTD Trim", id) Then trmckt_RTD.set_value(3, RTD_Trim(id) + 128)
+        If Get_Val("OTP Thresh", id) Then cmp_OTPThreshold.set_initCurr(OTP_Thresh(id))
+        If Get_Val("OTP Flag", id) Then
+            bx_OTPFlagTimingAction.popup.set_drop(0, OTP_F(2, id))
+            bx_OTPFlagTimingAction.popup.set_drop(1, OTP_F(1, id))
+        End If
+
+        ' The SR edges decide whether SR soft start can stay enabled (see LeftChecks).
+        Get_Val("SR1_R", id)
+        Get_Val("SR1_F", id)
+        Get_Val("SR2_R", id)
+        Get_Val("SR2_F", id)
+        lbl_SRSoftStartWarning.Visible = Not (SR1_T(0, id) > SR1_T(1, id) And SR2_T(0, id) > SR2_T(1, id))
+        If Get_Val("Dis LLM SS", id) Then multichbx_SoftStart1.setState(0, CCMSS(id))
+        If Get_Val("Force SSF", id) Then multichbx_SoftStart1.setState(1, FSSF(id))
+        If Get_Val("SR Soft Start Always", id) Then multichbx_SoftStart1.setState(2, SRSSA(id))
+        If Get_Val("Disable F", id) Then multichbx_SoftStart1.setState(3, IIf(Disable_F(7, id), 1, 0))
+        If Get_Val("SR Soft Start Enable", id) Then multichbx_SoftStart1.setState(4, SRSSE(id))
+        If Get_Val("VS Blank", id) Then multichbx_SoftStart2.setState(0, VSB(id))
+        If Get_Val("SS PC", id) Then multichbx_SoftStart2.setState(1, LLPFG(id))
+        If Get_Val("Soft Trans", id) Then multichbx_SoftStart2.setState(2, AUTOLPF(id))
+        If Get_Val("Trans Speed", id) Then multcmbx_General.set_drop(0, TS(id))
+        If Get_Val("Soft Start Ramp Rate", id) Then multcmbx_General.set_drop(1, SSRR(id))
+        If Get_Val("SRXR", id) Then multcmbx_General.set_drop(2, SRXR(id))
     End Sub
 End Class

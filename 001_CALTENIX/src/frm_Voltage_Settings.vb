@@ -304,16 +304,109 @@ Public Class frm_Voltage_Settings
         End Select
     End Sub
 
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+    ' The trim lists are filled once: refilling clears the selection, and a trim handler would
+    ' write that.
+    Dim Trim_Lists As Boolean
+
+    ''' <summary>
+    ''' Reads the voltage settings and shows them. The limit lists come from the conversions of the
+    ''' board's nominal output voltage.
+    ''' </summary>
     Public Sub Form_Setup()
+        Dim id As Integer = CInt(Me.Name)
+        Dim i As Integer
+        Dim OVSList(255), OVPList(31), FOVPList(63), UVPList(81), TrimList(255) As String
+
+        For i = 0 To 255
+            OVSList(i) = OVS_Conversion(i, id)
+            TrimList(i) = (i - 128).ToString
+        Next
+        ' The accurate VS1 OVP limit has the same 89 offset as VS3 (see Cal_Limits).
+        For i = 0 To 31
+            OVPList(i) = VS3OVP_Conversion(i, id)
+        Next
+        For i = 0 To 63
+            FOVPList(i) = VS1FOVP_Conversion(i, id)
+        Next
+        For i = 0 To 81
+            UVPList(i) = VS1UVP_Conversion(i, id)
+        Next
+        Fill(cmbx_VS3OVPLimit, cmp_VS3OVPLimit, OVPList)
+        Fill(cmbx_VS1AccurateOVPLimit, cmp_VS1AccurateOVPLimit, OVPList)
+        Fill(cmbx_VS1FastOVPLimit, cmp_VS1FastOVPLimit, FOVPList)
+        Fill(cmbx_VS1UVPLimit, Opamp_Popup3, UVPList)
+        If Not Trim_Lists Then
+            trmckt_VS3.set_items(0, OVSList)
+            trmckt_VS3.set_items(1, TrimList)
+            trmckt_VS2.set_items(0, TrimList)
+            trmckt_VS1.set_items(0, TrimList)
+            cmbx_AutoTrimOVS.Items.AddRange(OVSList)
+            cmbx_AutoTrimVS3TrimValue.Items.AddRange(TrimList)
+            Trim_Lists = True
+        End If
+
+        ' Trims are shown with a +128 offset, as the trim handlers read them.
+        If Get_Val("OVS", id) Then trmckt_VS3.value(0) = OVS(id)
+        If Get_Val("VS3 Trim", id) Then trmckt_VS3.value(1) = VS3Trim(id) + 128
+        If Get_Val("VS2 Trim", id) Then trmckt_VS2.value(0) = VS2Trim(id) + 128
+        If Get_Val("VS1 Trim", id) Then trmckt_VS1.value(0) = VS1Trim(id) + 128
+        If Get_Val("VS3 OVP Limit", id) Then cmbx_VS3OVPLimit.SelectedIndex = VS3OVPLimit(id)
+        If Get_Val("VS1 OVP Limit", id) Then cmbx_VS1AccurateOVPLimit.SelectedIndex = VS1OVPLimit(id)
+        If Get_Val("VS1 FOVP Limit", id) Then cmbx_VS1FastOVPLimit.SelectedIndex = VS1FOVPLimit(id)
+        If Get_Val("VS1 UVP Limit", id) Then cmbx_VS1UVPLimit.SelectedIndex = VS1UVPLimit(id)
+        If Get_Val("VS3 OVP Debounce", id) Then bx_VS3OVPDebounce.set_drop(0, VS3OVPDebounce(id))
+        If Get_Val("VS1 OVP Debounce", id) Then bx_VS1Sampling.set_drop(0, VS1OVPDebounce(id))
+        If Get_Val("VS1 FOVP Debounce", id) Then bx_VS1FOVPDebounce.set_drop(0, VS1FOVPDebounce(id))
+        ' In the flag boxes popup entry 0 (timing) is element 2 and entry 1 (action) element 1.
+        If Get_Val("VS3OVP Flag", id) Then
+            bx_VS2VS3LoadOVPFaultTimingAction.popup.set_drop(0, VS3OVP_F(2, id))
+            bx_VS2VS3LoadOVPFaultTimingAction.popup.set_drop(1, VS3OVP_F(1, id))
+        End If
+        If Get_Val("Voltage Sense Flag", id) Then
+            bx_VoltageContinuityFaultTimingAction.popup.set_drop(0, Voltage_Sense_F(2, id))
+            bx_VoltageContinuityFaultTimingAction.popup.set_drop(1, Voltage_Sense_F(1, id))
+        End If
+        If Get_Val("VS1UVP Flag", id) Then
+            bx_VS1LocalUVPFaultTimingAction.popup.set_drop(0, VS1UVP_F(2, id))
+            bx_VS1LocalUVPFaultTimingAction.popup.set_drop(1, VS1UVP_F(1, id))
+        End If
+        ' The VS1 OVP timing is the accurate debounce box (see VS1AccDeb).
+        If Get_Val("VS1OVP Flag", id) Then
+            bx_VS1OVPDebounce.set_drop(0, VS1OVP_F(2, id))
+            bx_VS1LocalOVPFaultTimingAction.popup.set_drop(1, VS1OVP_F(1, id))
+        End If
+        If Get_Val("VS3 Regul", id) Then multichbx_RegulateVS3.setState(0, VS3_Regul(id))
+        If Get_Val("VS Slew Rate", id) Then cmbx_VS3SlewRate.SelectedIndex = VSR(id)
+        Cal_Limits(id)
     End Sub
-    ' SKELETON: declarations only; a later issue writes the behaviour.
+
+    ' Gives a limit combo and its popup the list, when it has changed.
+    Private Sub Fill(ByVal cmbx As ComboBox, ByVal cmp As BELNEVIO.opamp_input_clickable, ByVal list() As String)
+        If list.SequenceEqual(cmbx.Items.Cast(Of String)) Then Exit Sub
+        cmbx.Items.Clear()
+        cmbx.Items.AddRange(list)
+        cmp.setPopupDropdowns = list
+    End Sub
+
+    ' Each limit combo writes its limit and keeps its popup in step, as VS3OVPLim does the reverse.
     Private Sub cmbx_VS3OVPLimit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        VS3OVPLimit(Me.Name) = cmbx_VS3OVPLimit.SelectedIndex
+        cmp_VS3OVPLimit.popup.set_drop(VS3OVPLimit(Me.Name))
+        Dim h = Set_Val("VS3 OVP Limit", Me.Name)
     End Sub
     Private Sub cmbx_VS1AccurateOVPLimit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        VS1OVPLimit(Me.Name) = cmbx_VS1AccurateOVPLimit.SelectedIndex
+        cmp_VS1AccurateOVPLimit.popup.set_drop(VS1OVPLimit(Me.Name))
+        Dim h = Set_Val("VS1 OVP Limit", Me.Name)
     End Sub
     Private Sub cmbx_cmbx_VS1FastOVPLimit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        VS1FOVPLimit(Me.Name) = cmbx_VS1FastOVPLimit.SelectedIndex
+        cmp_VS1FastOVPLimit.popup.set_drop(VS1FOVPLimit(Me.Name))
+        Dim h = Set_Val("VS1 FOVP Limit", Me.Name)
     End Sub
     Private Sub cmbx_VS1UVPLimit_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        VS1UVPLimit(Me.Name) = cmbx_VS1UVPLimit.SelectedIndex
+        Opamp_Popup3.popup.set_drop(VS1UVPLimit(Me.Name))
+        Dim h = Set_Val("VS1 UVP Limit", Me.Name)
     End Sub
 End Class
