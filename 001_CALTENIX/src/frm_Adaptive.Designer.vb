@@ -185,7 +185,7 @@ Partial Class frm_Adaptive
         'frm_Adaptive
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1000, 524)
         Me.Controls.Add(Me.Label9)
         Me.Controls.Add(Me.cmb_AvgT)

@@ -349,7 +349,10 @@ Public Class frm_CS1
         Dim i As Integer
         Dim OCPList(31), TrimList(255) As String
 
-        ' The designer's OCP list fits one board only; the limits follow this board's CS1 nominal.
+        ' The designer's OCP list fits one board only; the limits follow this board's CS1 nominal
+        ' and CS1_V_Range, which reading the switching frequency sets.
+        Get_Val("Full Bridge", id)
+        Get_Val("SwitchFreq", id)
         For i = 0 To 31
             OCPList(i) = CS1OCP_Conversion(i, id)
         Next
