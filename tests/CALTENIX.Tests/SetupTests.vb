@@ -231,3 +231,60 @@ Public Class SetupTests
     End Sub
 
 End Class
+
+' The conversion rules the settings windows rest on: each list position is the register code.
+Public Class SetupConversionTests
+    Inherits ProgramRun
+
+    <Fact>
+    Public Sub Dead_time_codes_go_back_to_the_registers_they_came_from()
+        ' Pointer steps 1..15 (35 ns down to -35 ns at scale 0); step 8 is 0 ns, register 0.
+        For cmb As Integer = 1 To 15
+            Assert.Equal(cmb, Reg_2_DTCmb(DTCmb_2_Reg(cmb)))
+        Next
+        Assert.Equal({7, 0, 9}, {DTCmb_2_Reg(1), DTCmb_2_Reg(8), DTCmb_2_Reg(9)})
+    End Sub
+
+    <Fact>
+    Public Sub Signed_trims_round_trip_through_their_register_codes()
+        Rescan("")
+        For Each v In {-128, -1, 0, 127}
+            VS2Trim(0) = v
+            Set_Val("VS2 Trim", 0)
+            VS2Trim(0) = 99
+            Get_Val("VS2 Trim", 0)
+            Assert.Equal(v, VS2Trim(0))
+        Next
+        For Each v In {-64, -1, 63}
+            CS2_O_Trim(0) = v
+            Set_Val("CS2 O Trim", 0)
+            Get_Val("CS2 O Trim", 0)
+            Assert.Equal(v, CS2_O_Trim(0))
+        Next
+        For Each v In {-32, 31}
+            CS2_G_Trim(0) = v
+            Set_Val("CS2 G Trim", 0)
+            Get_Val("CS2 G Trim", 0)
+            Assert.Equal(v, CS2_G_Trim(0))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Limit_lists_scale_with_the_board_and_the_CS2_range()
+        Rescan("")
+        Cal_Nom(0)
+        ' 12 V nominal: VS3 OVP code 39 is 160 %, fast OVP code 0 is 80 %, UVP code 64 is 80 %.
+        Assert.Equal(" 160%.. 19.2 V", VS3OVP_Conversion(39, 0))
+        Assert.StartsWith(" 80%..", VS1FOVP_Conversion(0, 0))
+        Assert.Equal(" 80%.. 9.6 V", VS1UVP_Conversion(64, 0))
+        ' The 120 mV range doubles every CS2 ampere figure; CCM codes 0..5 share code 5's.
+        CS2_Nom(1, 0) = 0
+        Dim a60 As Single = Val(Split(CS2OCP_Conversion(255, 0), "|")(1))
+        Dim ccm As String = CS2CCM_Conversion(0, 0)
+        CS2_Nom(1, 0) = 1
+        Assert.Equal(2 * a60, Val(Split(CS2OCP_Conversion(255, 0), "|")(1)), 2)
+        Assert.NotEqual(ccm, CS2CCM_Conversion(0, 0))
+        Assert.Equal(CS2CCM_Conversion(5, 0), CS2CCM_Conversion(0, 0))
+        Get_Val("CS2 Nom", 0)
+    End Sub
+End Class
