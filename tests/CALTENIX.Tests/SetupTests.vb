@@ -66,7 +66,7 @@ Public Class SetupTests
             For r As Integer = &H41 To &H58
                 I2C(0, r, "W", 7, 0, 0)
             Next
-            Assert.IsType(Of frm_PWM_Res)(Open(Of Form)("btn_PWMSettings", "PWM & SR Settings"))
+            Assert.IsType(Of frm_PWM_Res)(Open(Of Form)("btn_PWMSettings", "PWM & SR Settings (Res)"))
             I2C(0, &H40, "W", 5, 0, &H14)
             Assert.IsType(Of frm_PWM)(Open(Of Form)("btn_PWMSettings", "PWM & SR Settings"))
         Next
