@@ -35,6 +35,7 @@ Partial Class frm_Adaptive
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.cmb_AvgT = New System.Windows.Forms.ComboBox()
+        Me.btn_frm_Adaptive_exit = New BELNEVIO.exit_button()
         Me.SuspendLayout()
         '
         'Label5
@@ -182,11 +183,30 @@ Partial Class frm_Adaptive
         Me.cmb_AvgT.Size = New System.Drawing.Size(55, 21)
         Me.cmb_AvgT.TabIndex = 75
         '
+        'btn_frm_Adaptive_exit
+        '
+        Me.btn_frm_Adaptive_exit.BackColor = System.Drawing.Color.Transparent
+        Me.btn_frm_Adaptive_exit.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.btn_frm_Adaptive_exit.FlatAppearance.BorderSize = 0
+        Me.btn_frm_Adaptive_exit.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btn_frm_Adaptive_exit.ForeColor = System.Drawing.Color.Black
+        Me.btn_frm_Adaptive_exit.HoverBackColor = System.Drawing.Color.DarkRed
+        Me.btn_frm_Adaptive_exit.HoverTextColor = System.Drawing.Color.White
+        Me.btn_frm_Adaptive_exit.Location = New System.Drawing.Point(975, 0)
+        Me.btn_frm_Adaptive_exit.Name = "btn_frm_Adaptive_exit"
+        Me.btn_frm_Adaptive_exit.OriginalBackColor = System.Drawing.Color.Transparent
+        Me.btn_frm_Adaptive_exit.OriginalTextColor = System.Drawing.Color.Black
+        Me.btn_frm_Adaptive_exit.Size = New System.Drawing.Size(25, 25)
+        Me.btn_frm_Adaptive_exit.TabIndex = 77
+        Me.btn_frm_Adaptive_exit.Text = "X"
+        Me.btn_frm_Adaptive_exit.UseVisualStyleBackColor = False
+        '
         'frm_Adaptive
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1000, 524)
+        Me.Controls.Add(Me.btn_frm_Adaptive_exit)
         Me.Controls.Add(Me.Label9)
         Me.Controls.Add(Me.cmb_AvgT)
         Me.Controls.Add(Me.Label8)
@@ -218,4 +238,5 @@ Partial Class frm_Adaptive
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents cmb_AvgT As System.Windows.Forms.ComboBox
+    Friend WithEvents btn_frm_Adaptive_exit As BELNEVIO.exit_button
 End Class

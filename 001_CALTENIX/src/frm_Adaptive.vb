@@ -28,6 +28,12 @@ Public Class frm_Adaptive
         Get_Values()
         Form_Setup()
     End Sub
+
+    Private Sub Exit_button1_Click(sender As System.Object, e As System.EventArgs) Handles btn_frm_Adaptive_exit.Click
+        frm_Win_Navi.Del_Win(Me.Text)
+        If frm_Main.ActiveMdiChild.Name <> Me.Name Then Me.Select()
+        Me.Close()
+    End Sub
     ''' <summary>
     ''' Reorders Arrange by ascending numeric value while keeping each name paired with its value.
     ''' </summary>

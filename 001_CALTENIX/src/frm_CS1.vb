@@ -391,11 +391,11 @@ Public Class frm_CS1
         If Get_Val("Flagin Pol", id) Then sw_FlagInPolarity.set_state(Flagin_Pol(id))
         If Get_Val("FF Enable", id) Then sw_FFEnable.Set_state(FF_Enable(id))
         If Get_Val("FF Gain", id) Then gain_FFGain.set_initGain(FF_Gain(id))
-        If Get_Val("VSB Enable", id) Then sw_VSBEnable.Set_state(VSB_Enable(id))
+        If Get_Val("VSB Enable", id) Then sw_VSBEnable.Set_state(IIf(VSB_Enable(id), 1, 0))
         If Get_Val("VSB Gain", id) Then gain_VSBGain.set_initGain(VSB_Gain(id))
         If Get_Val("VSB Blanking", id) Then sw_VSBBlanking.set_state(VSB_Blanking(id))
         If Get_Val("VSB Edge", id) Then bx_VSBEdges.set_drop(0, VSB_Edge(id))
-        If Get_Val("VSB2 Enable", id) Then sw_VSB2Enable.set_state(VSB2_Enable(id))
+        If Get_Val("VSB2 Enable", id) Then sw_VSB2Enable.set_state(IIf(VSB2_Enable(id), 1, 0))
         If Get_Val("Res_Mode", id) Then feed_fwd_reso_mode()
     End Sub
 End Class

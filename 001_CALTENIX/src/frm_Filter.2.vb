@@ -505,10 +505,14 @@ Partial Public Class frm_Filter
                 Variable_Change = True
                 btn_Apply.BackgroundImage = My.Forms.frm_Main.imlst_Buttons.Images(0)
             Else
-                ' Declining removes the window from the navigator and closes it.
-                My.Forms.frm_Win_Navi.Del_Win(Text)
-                If My.Forms.frm_Main.ActiveMdiChild.Name <> Me.Name Then MyBase.Select()
-                Close()
+                ' Declining removes the window from the navigator and closes it, once Open_Window
+                ' has shown and listed it; until then, activating it no longer asks again.
+                RemoveHandler Activated, AddressOf frm_Filter_Activated
+                BeginInvoke(New MethodInvoker(Sub()
+                                                  My.Forms.frm_Win_Navi.Del_Win(Text)
+                                                  If My.Forms.frm_Main.ActiveMdiChild.Name <> Me.Name Then MyBase.Select()
+                                                  Close()
+                                              End Sub))
             End If
         End If
     End Sub

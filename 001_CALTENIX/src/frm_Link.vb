@@ -194,7 +194,7 @@ Public Class frm_Link
             Unlock_Test(Selected_ID)
 
         End If
-        btn_Unlock.BackgroundImage = frm_Main.imlst_Unlock.Images(IIf(Unlock(Global_ID), 1, 0))
+        btn_Unlock.BackgroundImage = frm_Main.imlst_Unlock.Images(IIf(Unlock(Selected_ID), 1, 0))
     End Sub
 
     Private Sub btn_BEEPROM_Click(sender As Object, e As EventArgs) Handles btn_BEEPROM.Click

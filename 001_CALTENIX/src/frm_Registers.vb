@@ -23,6 +23,7 @@ Public Class frm_Registers
             End If
         Next
         frm_Registers_Setup(3)
+        Reg_Selected = 3
     End Sub
 
     Private Sub lv_Reg_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles lv_Reg.SelectedIndexChanged

@@ -235,14 +235,17 @@ Public Class frm_Voltage_Settings
     End Sub
     Private Sub VS1UVP() Handles Opamp_Popup3.valsChanged
         VS1UVPLimit(Me.Name) = Opamp_Popup3.popup.index ' Update VS1 UVP Limit
+        cmbx_VS1UVPLimit.SelectedIndex = VS1UVPLimit(Me.Name)
         Dim h = Set_Val("VS1 UVP Limit", Me.Name)
     End Sub
     Private Sub VS1OVP() Handles cmp_VS1AccurateOVPLimit.valsChanged
         VS1OVPLimit(Me.Name) = cmp_VS1AccurateOVPLimit.popup.index ' Update VS1 OVP
+        cmbx_VS1AccurateOVPLimit.SelectedIndex = VS1OVPLimit(Me.Name)
         Dim h = Set_Val("VS1 OVP Limit", Me.Name)
     End Sub
     Private Sub VS1FOVP() Handles cmp_VS1FastOVPLimit.valsChanged
         VS1FOVPLimit(Me.Name) = cmp_VS1FastOVPLimit.popup.index ' Update VS1 Fast OVP
+        cmbx_VS1FastOVPLimit.SelectedIndex = VS1FOVPLimit(Me.Name)
         Dim h = Set_Val("VS1 FOVP Limit", Me.Name)
     End Sub
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams

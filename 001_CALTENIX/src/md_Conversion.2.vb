@@ -569,8 +569,7 @@ Partial Module md_Conversion
                 Flagin_Pol(id) = i
             Case "VSB Enable"
                 OK = I2C(id, &H28, "R", 6, 6, i)
-                ' Inverted: bit 6 clear is stored as enabled (1).
-                VSB_Enable(id) = IIf(i = 1, 0, 1)
+                VSB_Enable(id) = IIf(i = 1, 1, 0)
             Case "VSB Blanking"
                 OK = I2C(id, &H28, "R", 5, 5, i)
                 VSB_Blanking(id) = i

@@ -55,6 +55,16 @@ Public Class ChipIoTests
             MyProject.Forms.frm_Link.btn_Unlock.PerformClick()
             Assert.Equal(before, Unlock(0))
         Next
+        ' The padlock shows the chip toggled (57h's window active), not the one in the combo.
+        Rescan("50,57")
+        Dim lst = MyProject.Forms.frm_Main.imlst_Unlock
+        Dim red As New Bitmap(lst.ImageSize.Width, lst.ImageSize.Height)
+        Graphics.FromImage(red).Clear(Color.Red)
+        lst.Images(1) = red
+        Selected_ID = 1
+        MyProject.Forms.frm_Link.btn_Unlock.PerformClick()
+        Assert.NotEqual(Unlock(0), Unlock(1))
+        Assert.Equal(Unlock(1), CType(MyProject.Forms.frm_Link.btn_Unlock.BackgroundImage, Bitmap).GetPixel(1, 1).R = 255)
     End Sub
 
     <Fact>
@@ -85,6 +95,10 @@ Public Class ChipIoTests
             Rescan(chips)
             Open_Window("Registers", Global_ID)
             Dim w As frm_Registers = MyProject.Forms.frm_Main.MdiChildren.First(Function(f) f.Text.EndsWith("Register Map"))
+            ' Before a row is chosen, Read reads the register shown: 03h.
+            I2C(0, 3, "W", 7, 0, &H5A)
+            w.btn_Read.PerformClick()
+            Assert.Equal({"Flags4", "5A"}, {w.lbl_CmdName.Text, w.txbx_DataHex.Text})
             Pick(w, "2C h")
             w.txbx_DataHex.Text = "28"
             w.btn_WriteSend.PerformClick()

@@ -92,6 +92,20 @@ Public Class FilterTests
     End Sub
 
     <Fact>
+    Public Sub Declining_the_defaults_closes_only_the_Filter_window()
+        Rescan("50")
+        For r = &H60 To &H63
+            I2C(0, r, "W", 7, 0, 0)
+        Next
+        Answer("No")
+        Open_Window("Filter_Settings", 0)
+        Pump(Function() Not MyProject.Forms.frm_Main.MdiChildren.OfType(Of frm_Filter).Any())
+        Assert.Empty(MyProject.Forms.frm_Main.MdiChildren.OfType(Of frm_Filter))
+        Assert.False(Navi(".." & Device_Address(0, 3) & "-" & Hex(Device_Address(0, 2)) & "h: Filter Settings"))
+        Assert.True(MyProject.Forms.frm_Main.Visible)
+    End Sub
+
+    <Fact>
     Public Sub Digital_and_feedback_responses_meet_the_register_gains()
         Dim w = Open("")
         Try

@@ -29,26 +29,6 @@ Public Class PwmTests
         Next
     End Sub
 
-    Private Shared Function Navi(ByVal title As String) As Boolean
-        Return MyProject.Forms.frm_Win_Navi.WinNaviButtonContainer1.Controls.Cast(Of Control).Any(Function(c) c.Text = title)
-    End Function
-
-    ' Answers the next message box with the button whose text is text; the timer stops then.
-    Private Shared Function Answer(ByVal text As String) As Timer
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   Dim b As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = text)
-                                   If f.GetType().Name.Contains("MessageBox") AndAlso b IsNot Nothing Then
-                                       t.Stop()
-                                       b.PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
     <Fact>
     Public Sub Fixed_PWM_window_shows_edits_and_applies_the_device_settings()
         For Each chips In {"50", ""}

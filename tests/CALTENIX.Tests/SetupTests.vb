@@ -87,6 +87,11 @@ Public Class SetupTests
             Assert.Equal({12, 128 + 5, 128 - 6}, {w.cmbx_VS3OVPLimit.SelectedIndex, w.trmckt_VS2.value(0), w.trmckt_VS1.value(0)})
             w.cmbx_VS1FastOVPLimit.SelectedIndex = 40
             Assert.Equal({40, 40}, {Field(&H37, 5, 0), w.cmp_VS1FastOVPLimit.popup.index})
+            ' And the other way: each VS1 limit popup moves its combo.
+            w.Opamp_Popup3.popup.set_drop(3)
+            w.cmp_VS1AccurateOVPLimit.popup.set_drop(4)
+            w.cmp_VS1FastOVPLimit.popup.set_drop(5)
+            Assert.Equal({3, 4, 5}, {w.cmbx_VS1UVPLimit.SelectedIndex, w.cmbx_VS1AccurateOVPLimit.SelectedIndex, w.cmbx_VS1FastOVPLimit.SelectedIndex})
             Click(w.btn_OpenAutoTrimVS1AndVS2)
             Click(w.btn_AutoTrimVS1AndVS2)
             Pump(Function() w.lbl_AutoTrimVS1andVS2Progress.Text = "Auto Trim complete!")
@@ -101,8 +106,9 @@ Public Class SetupTests
             I2C(0, &H22, "W", 4, 0, 7)
             I2C(0, &H21, "W", 7, 0, 9)
             I2C(0, &H13, "W", 15, 4, 2000)
+            I2C(0, &H28, "W", 6, 3, 9)
             Dim w = Open(Of frm_CS1)("btn_CS1Settings", "CS1 Settings")
-            Assert.Equal({7, 128 + 9}, {w.cmp_OCPLimit.index, w.trimckt_CS1.value(0)})
+            Assert.Equal({7, 128 + 9, 1, 1}, {w.cmp_OCPLimit.index, w.trimckt_CS1.value(0), w.sw_VSBEnable.Get_State, w.sw_VSB2Enable.Get_State})
             w.bx_CS1FastBlanking.set_drop(0, 5)
             Assert.Equal({5, 7}, {Field(&H22, 7, 5), Field(&H22, 4, 0)})
             ' The current read at trim 0 is entered, so the search ends at once.
@@ -227,6 +233,10 @@ Public Class SetupTests
             down.Invoke(w, {New MouseEventArgs(MouseButtons.Left, 1, 303, 34 + 28 * 3, 0)})
             w.btn_Apply.PerformClick()
             Assert.Equal({5, 3, 6}, {Field(&H69, 7, 4), Field(&H69, 3, 0), Field(&H7F, 7, 0)})
+            Dim title As String = w.Text
+            Click(w.btn_frm_Adaptive_exit)
+            Assert.True(w.IsDisposed)
+            Assert.False(Navi(title))
         Next
     End Sub
 
