@@ -93,6 +93,10 @@ Public Class LC_stage
                 hoverable.Size = Me.Size
                 Me.Controls.Add(hoverable)
 
+                ' Hover may be switched on again: each handler is added once only.
+                RemoveHandler hoverable.Click, AddressOf hoverclick
+                RemoveHandler hoverable.MouseEnter, AddressOf hoverMouseEnter
+                RemoveHandler hoverable.MouseLeave, AddressOf hoverMouseLeave
                 AddHandler hoverable.Click, AddressOf hoverclick
                 AddHandler hoverable.MouseEnter, AddressOf hoverMouseEnter
                 AddHandler hoverable.MouseLeave, AddressOf hoverMouseLeave

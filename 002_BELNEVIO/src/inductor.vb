@@ -86,6 +86,8 @@ Public Class inductor : Inherits UserControl
                 ' Sized only when hover is switched on; a later resize does not change it.
                 hoverable.Size = Me.Size
                 Me.Controls.Add(hoverable)
+                ' Hover may be switched on again: the handler is added once only.
+                RemoveHandler hoverable.Click, AddressOf hoverclick
                 AddHandler hoverable.Click, AddressOf hoverclick
             Case False
                 Me.Controls.Remove(hoverable)

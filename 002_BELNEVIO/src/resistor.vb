@@ -231,6 +231,10 @@ Partial Public Class resistor
             Case True
                 _Hoverable.Size = Size
                 Controls.Add(_Hoverable)
+                ' Hover may be switched on again: each handler is added once only.
+                RemoveHandler _Hoverable.Click, AddressOf hoverclick
+                RemoveHandler _Hoverable.MouseEnter, AddressOf hoverMouseEnter
+                RemoveHandler _Hoverable.MouseLeave, AddressOf hoverMouseLeave
                 AddHandler _Hoverable.Click, AddressOf hoverclick
                 AddHandler _Hoverable.MouseEnter, AddressOf hoverMouseEnter
                 AddHandler _Hoverable.MouseLeave, AddressOf hoverMouseLeave

@@ -494,6 +494,9 @@ Public Class SnubberORWaveform1055
                     Else
                         _SnubberOnTime = SnubberOnTime
                     End If
+                    ' Whichever check ran, the current maximum and then the time left in the period
+                    ' still hold (Mono ignores Cursor.Clip, so the pointer can be anywhere).
+                    _SnubberOnTime = Math.Min(Math.Min(_SnubberOnTime, _MaximumSnubberOnTime), _WaveformPeriod - _WaveformFirstActivatedEdgeTime)
                     _SnubberOnTime = Math.Round(_SnubberOnTime / 0.02) * 0.02 'Enforce granularity of 20 ns
                     _WaveformFirstDeactivatedEdgeTime = _WaveformFirstActivatedEdgeTime + _SnubberOnTime
                     _WaveformSecondDeactivatedEdgeTime = _WaveformSecondActivatedEdgeTime + _SnubberOnTime

@@ -218,8 +218,9 @@ Public Class SyncWaveform1055
                                         New Size( _
                                                 (Me.Width - 2 * LeftRightMargins) / temp - TimeToPosition(_WaveformPeriod / 16) + LeftRightMargins + 1, 1))
 
-            ' update rising edge time as rounded quotient of 1/16th of SPF
-            _WaveformRisingEdgeTime = Math.Round(PositionToTime(Me.PointToClient(Control.MousePosition).X) / (_WaveformPeriod / 16)) * _WaveformPeriod / 16
+            ' update rising edge time as rounded quotient of 1/16th of SPF, kept within 1 to 16
+            ' sixteenths as the SyncDelayIndex setter keeps it (Mono ignores Cursor.Clip)
+            _WaveformRisingEdgeTime = Math.Min(Math.Max(Math.Round(PositionToTime(Me.PointToClient(Control.MousePosition).X) / (_WaveformPeriod / 16)), 1), 16) * _WaveformPeriod / 16
 
             If _WaveformRisingEdgeTime - 0.5 * _WaveformPeriod < 0 Then
                 _WaveformFallingEdgeTime = _WaveformRisingEdgeTime + 0.5 * _WaveformPeriod

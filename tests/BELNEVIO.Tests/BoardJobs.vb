@@ -19,6 +19,23 @@ Public Class BoardJobs
         End Using
     End Sub
 
+    <Fact> Sub BoardTopologyOpensThePopupOnceAClick()
+        Dim b As New board_topology
+        Using UI.Host(b)
+            b.setFirstLoad()
+            b.HoverEnabled = True ' as the Setup window has it: hover switched on once more
+            For Each c As Object In {All(Of inductor_clickable)(b)(0), All(Of resistor_clickable)(b)(0)}
+                b.Topology = If(TypeOf c Is inductor_clickable, topology_primary.topologyType.PHASE_SHIFTED_FULL_BRIDGE, topology_primary.topologyType.FULL_BRIDGE_RESONANT)
+                Dim popup As Form = c.popup, opens As Integer = 0
+                AddHandler popup.VisibleChanged, Sub(s, e)
+                                                     If popup.Visible Then opens += 1 : popup.BeginInvoke(New MethodInvoker(AddressOf popup.Close))
+                                                 End Sub
+                ClickOn(c)
+                Assert.Equal(1, opens)
+            Next
+        End Using
+    End Sub
+
     <Fact> Sub BoardTopology1055FollowsThePrimaryAndTheSRInputs()
         Dim b As New board_topology1055
         Using UI.Host(b)

@@ -28,6 +28,14 @@ Public Module UI
         Raise(handle, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, parentX - handle.Left, 1, 0))
     End Sub
 
+    ''' <summary>Puts the pointer at p in c, then presses on handle, moves and releases there.</summary>
+    Public Sub DragPointer(handle As Control, c As Control, p As Point)
+        Cursor.Position = c.PointToScreen(p)
+        Raise(handle, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Raise(handle, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 0, 0, 0))
+        Raise(handle, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
     ''' <summary>Calls back with the sender each time the named event (sender, e) is raised.</summary>
     Public Sub OnEvent(source As Object, eventName As String, callback As Action(Of Object))
         Dim ev = source.GetType().GetEvent(eventName)

@@ -140,6 +140,20 @@ Public Class WaveformTests
         f.Close()
     End Sub
 
+    ' SyncWaveform1055: an over-drag stops at 1 and 16 sixteenths (Mono ignores Cursor.Clip).
+    <Fact>
+    Public Sub SyncWaveform_over_drag_stops_at_the_limits()
+        Dim s As New SyncWaveform1055 With {.Size = New Size(510, 60)}
+        Dim f = Host(s)
+        Dim h = Child(Of Control)(s, "risingEdgeClickAndDrag")
+        ' 500 px over two 5 us periods: x = 5 + 50 t. x 355 is 7 us, x 2 is before 0.
+        DragPointer(h, s, New Point(355, 30))
+        Assert.Equal(16, s.SyncDelayIndex)
+        DragPointer(h, s, New Point(2, 30))
+        Assert.Equal(1, s.SyncDelayIndex)
+        f.Close()
+    End Sub
+
     ' SyncWaveform1055: a new period keeps the 1/16 delay index (was lost: 4 became 2 at 10 us).
     <Fact>
     Public Sub SyncWaveform_keeps_its_delay_index_when_the_period_changes()
@@ -173,6 +187,22 @@ Public Class WaveformTests
         Assert.Equal(0.8, s.SnubberOnTime, 3)
         Assert.Equal(1.5, s.WaveformFirstDeactivatedEdgeTime, 3)
         Assert.Equal(2, raised)
+        f.Close()
+    End Sub
+
+    ' SnubberORWaveform1055: an over-drag of the on-time stops at its maximum and at the period end.
+    <Fact>
+    Public Sub SnubberWaveform_over_drag_stops_at_the_limits()
+        Dim s As New SnubberORWaveform1055 With {.Size = New Size(510, 60), .SnubberDelay = 0.3}
+        Dim f = Host(s)
+        Dim d = Child(Of Control)(s, "DeactivatedEdgeClickAndDrag")
+        ' x = 5 + 50 t: x 355 is 7 us. Maximum 1 us by default, then 4.5 us; 4.2 us are left after 0.8.
+        DragPointer(d, s, New Point(355, 45))
+        Assert.Equal(1.0, s.SnubberOnTime, 3)
+        s.MaximumWaveformDeactivatedEdgeTime = 5
+        DragPointer(d, s, New Point(355, 45))
+        Assert.Equal(4.2, s.SnubberOnTime, 3)
+        Assert.Equal(5.0, s.WaveformFirstDeactivatedEdgeTime, 3)
         f.Close()
     End Sub
 
