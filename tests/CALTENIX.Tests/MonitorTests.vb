@@ -59,13 +59,45 @@ Public Class MonitorTests
             Assert.Equal({False, False, False, True}, {w.IndicatedBarAnnotated1.Visible, w.IndicatedBarAnnotated3.Visible, w.IndicatedBarAnnotated11.Visible, w.IndicatedBarAnnotated2.Visible})
             Assert.Equal(33, w.IndicatedBarAnnotated2.Left)
             w.Exit_button1.PerformClick()
-            Child("Scope").Close()
+            CType(Child("Scope"), frm_Scope).Exit_button1.PerformClick()
             hub.Exit_button1.PerformClick()
             Assert.Null(Child("Monitor"))
         Next
         For i As Integer = 0 To regs.Length - 1
             Reg_Value(regs(i), 0) = keep(i)
         Next
+    End Sub
+
+    ' The values a Scope channel's trace has held, oldest first.
+    Private Shared Function Row(ByVal s As frm_Scope, ByVal c As Integer) As Single()
+        Return Enumerable.Range(0, 120).Select(Function(k) s.trace(c, k)).Where(Function(v) Not Single.IsNaN(v)).Distinct().ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Scope_plots_a_reading_and_a_flag_as_the_chip_changes()
+        Rescan("50")
+        Click(MyProject.Forms.frm_Struct_Navi.lbl_monitor)
+        Dim hub As frm_Monitor_Main = Child("Monitor")
+        Click(hub.btn_Scope)
+        Dim s As frm_Scope = Child("Scope"), title As String = s.Text
+        ' VS1 and Flags1 bit 7, "Power Supply".
+        s.cmb_Ch1.SelectedIndex = 7
+        s.cmb_Ch2.SelectedIndex = 12
+        I2C(0, &H15, "W", 15, 4, 1024)
+        I2C(0, &H0, "W", 7, 0, 0)
+        s.btn_Start.PerformClick()
+        Pump(Function() Row(s, 0).Length = 1)
+        I2C(0, &H15, "W", 15, 4, 2559)
+        I2C(0, &H0, "W", 7, 0, &H80)
+        Pump(Function() s.trace(1, 119) = 1)
+        Assert.Equal({2, 2}, {Row(s, 0).Length, Row(s, 1).Length})
+        Assert.Equal({VS1_Val(0), 1.0F}, {s.trace(0, 119), s.trace(1, 119)})
+        s.cmb_Ch1.SelectedIndex = 0
+        Assert.Empty(Row(s, 0))
+        s.Exit_button1.PerformClick()
+        Assert.Null(Child("Scope"))
+        Assert.DoesNotContain(title, MyProject.Forms.frm_Win_Navi.WinNaviButtonContainer1.Controls.Cast(Of Control).Select(Function(c) c.Text))
+        hub.Exit_button1.PerformClick()
     End Sub
 
     <Fact>
