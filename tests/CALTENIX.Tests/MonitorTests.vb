@@ -96,7 +96,7 @@ Public Class MonitorTests
         Assert.Empty(Row(s, 0))
         s.Exit_button1.PerformClick()
         Assert.Null(Child("Scope"))
-        Assert.DoesNotContain(title, MyProject.Forms.frm_Win_Navi.WinNaviButtonContainer1.Controls.Cast(Of Control).Select(Function(c) c.Text))
+        Assert.False(Navi(title))
         hub.Exit_button1.PerformClick()
     End Sub
 
