@@ -434,7 +434,7 @@ Partial Class frm_CS1
         Me.cmp_OCPLimit.Location = New System.Drawing.Point(326, 283)
         Me.cmp_OCPLimit.Name = "cmp_OCPLimit"
         Me.cmp_OCPLimit.setConstant = ""
-        Me.cmp_OCPLimit.setDropdowns = New String() {"0.5 A", "0.49 A", "0.93 A", "1.37 A", "1.8 A", "2.24 A", "2.68 A", "3.12 A", "3.55 A", "3.99 A", "4.43 A", "4.87 A", "5.3 A", "5.74 A", "6.18 A", "6.62 A", "7.05 A", "7.49 A", "7.93 A", "8.37 A", "8.8 A", "9.24 A", "9.68 A", "10.12 A", "10.55 A", "10.99 A", "11.43 A", "11.87 A", "12.3 A", "12.74 A", "13.18 A", "13.62 A"}
+        Me.cmp_OCPLimit.setDropdowns = New String() {"0.05 A", "0.49 A", "0.93 A", "1.37 A", "1.8 A", "2.24 A", "2.68 A", "3.12 A", "3.55 A", "3.99 A", "4.43 A", "4.87 A", "5.3 A", "5.74 A", "6.18 A", "6.62 A", "7.05 A", "7.49 A", "7.93 A", "8.37 A", "8.8 A", "9.24 A", "9.68 A", "10.12 A", "10.55 A", "10.99 A", "11.43 A", "11.87 A", "12.3 A", "12.74 A", "13.18 A", "13.62 A"}
         Me.cmp_OCPLimit.setText = "OCP Limit"
         Me.cmp_OCPLimit.Size = New System.Drawing.Size(189, 72)
         Me.cmp_OCPLimit.TabIndex = 153
