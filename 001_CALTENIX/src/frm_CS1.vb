@@ -119,7 +119,7 @@ Public Class frm_CS1
 
     Private Sub FFEnable(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sw_FFEnable.Click
         FF_Enable(Me.Name) = sw_FFEnable.Get_State
-        Set_Val("FF Enable", Me.Name)
+        If Not Set_Val("FF Enable", Me.Name) Then Exit Sub
         If Not Set_Val("Go F", Me.Name) Then Exit Sub
     End Sub
 
