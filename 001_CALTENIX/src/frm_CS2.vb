@@ -97,6 +97,7 @@ Public Class frm_CS2
                 Call Delay(50)
                 If Get_Val("CS2 Reg", Me.Name) = False Then Exit Sub
             End While
+            If CS2_O_Trim(Me.Name) > 0 Then CS2_O_Trim(Me.Name) = CS2_O_Trim(Me.Name) - 1
         End If
 
         If Get_Val("CS2 Reg", Me.Name) = False Then Exit Sub
