@@ -404,8 +404,10 @@ Partial Public Class frm_Filter
                 Margin = Total_Ph
             End If
             lbl_GainCross.Text = CStr(Math.Round(Freq / 1000, 2)) & " KHz"
+        Else
+            lbl_GainCross.Text = "-"
         End If
-        ' When there is no crossing, "-" is shown, but lbl_GainCross keeps its previous text.
+        ' When there is no crossing, "-" is shown for both the margin and lbl_GainCross.
         lbl_PhaseMargin.Text = CStr(IIf(Cross_Count > 0, Str(Math.Round(Margin, 0)) & " deg", "-"))
 
         Index = 0
