@@ -6,8 +6,10 @@ Partial Public Class frm_Filter
 
     Private Sub txbx_NomFreq_TextChanged(sender As System.Object, e As System.EventArgs) Handles txbx_NomFreq.TextChanged
         ' Runs per keystroke. The form's Name must parse as an integer board index, and empty or
-        ' non-numeric text throws.
-        Board(38, CInt(Name)) = CSng(txbx_NomFreq.Text)
+        ' non-numeric text is ignored until it parses.
+        Dim T_Freq As Single
+        If Not Single.TryParse(txbx_NomFreq.Text, T_Freq) Then Return
+        Board(38, CInt(Name)) = T_Freq
         Form_Refresh()
     End Sub
 
