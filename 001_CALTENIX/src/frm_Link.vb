@@ -93,7 +93,7 @@ Public Class frm_Link
                 ' Str adds a leading space to non-negative numbers and Hex drops any prefix, so 88
                 ' in column 2 shows as 58.
                 lbl_SingleDevAdd.Text = ".." & Str(Device_Address(0, 3)) & _
-                    " -" & Str(Hex(Device_Address(0, 2))) & " h"
+                    " - " & Hex(Device_Address(0, 2)) & " h"
 
             Else
                 Frm_Link_Indicator1.partConnected()
@@ -115,7 +115,7 @@ Public Class frm_Link
                     ' the SelectedIndexChanged handler copies into Global_ID.
                     cmb_MultiDev.Items.Insert(iLabel, _
                         ".." & Str(Device_Address(i, 3)) & _
-                    " -" & Str(Hex(Device_Address(i, 2))) & " h")
+                    " - " & Hex(Device_Address(i, 2)) & " h")
 
                     iLabel += 1
                 Next i
