@@ -112,7 +112,7 @@ Public Class frm_Tools
     End Sub
 
     Private Sub btn_Update_Click(sender As System.Object, e As System.EventArgs) Handles btn_Update.Click
-        Shell("C:\Program Files\Internet Explorer\IEXPLORE.EXE http://www.vendor.example/en/power-management/digital-power-management/PRIRORIO1043/products/evaluation-kits/CU_eb_PRIRORIO1043_software/resources/fca.html", AppWinStyle.MaximizedFocus)
+        Process.Start("http://www.vendor.example/en/power-management/digital-power-management/PRIRORIO1043/products/evaluation-kits/CU_eb_PRIRORIO1043_software/resources/fca.html")
 
     End Sub
 
