@@ -116,7 +116,7 @@ Partial Module md_Conversion
                 Next k
                 DR_Val(30, id) = i / (2 ^ 8 - 1)
                 DR_Avg_Val(id) += DR_Val(30, id)
-                DR_Avg_Val(id) /= 30
+                DR_Avg_Val(id) /= 31
 
                 Dim DR As Single
                 ' The factor is 1 for a half bridge and 2 for a full bridge.
