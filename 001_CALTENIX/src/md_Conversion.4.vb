@@ -602,7 +602,7 @@ Partial Module md_Conversion
                 ' Types 0 and 2 remove the 160 offset before scaling.
                 Time_2_Res_Reg_ConversionSR = (val - 160) / 5
             Case 1
-                Time_2_Res_Reg_ConversionSR = IIf(val >= 0, (val - 160) / 5, 256 - ((val - 160) / (-5)))
+                Time_2_Res_Reg_ConversionSR = IIf(val >= 160, (val - 160) / 5, 256 - ((val - 160) / (-5)))
             Case 2
                 Time_2_Res_Reg_ConversionSR = (val - 160) / (-5)
         End Select
@@ -679,7 +679,7 @@ Partial Module md_Conversion
         If reg_val = Maxval Then
             OVS_Conversion = Str(Math.Round(100D, 1)) & "%.." & Str(Math.Round(OPV_Nom(0, id), 2)) & " V"
         Else
-            OVS_Conversion = Str(Math.Round(reg_val * 0.625, 1)) & "%.." & Str(Math.Round(OPV_Nom(0, id) * (Str(Math.Round((reg_val * 1.6) / 256, 3))), 2)) & " V"
+            OVS_Conversion = Str(Math.Round(reg_val * 0.625, 1)) & "%.." & Str(Math.Round(OPV_Nom(0, id) * (Val(Str(Math.Round((reg_val * 1.6) / 256, 3)))), 2)) & " V"
         End If
     End Function
     Public Function OVS_Conversion2(reg_val As Integer, id As Integer) As Single
@@ -688,7 +688,7 @@ Partial Module md_Conversion
         If reg_val = Maxval Then
             OVS_Conversion2 = Math.Round(OPV_Nom(0, id), 2)
         Else
-            OVS_Conversion2 = Math.Round(OPV_Nom(0, id) * (Str(Math.Round((reg_val * 1.6) / 256, 3))), 2)
+            OVS_Conversion2 = Math.Round(OPV_Nom(0, id) * (Val(Str(Math.Round((reg_val * 1.6) / 256, 3)))), 2)
         End If
     End Function
     Public Function VS3OVP_Conversion(reg_val As Integer, id As Integer) As String
