@@ -151,8 +151,8 @@ Partial Module md_Conversion
 
             Case "G"
 
-                ' Only values above 2^(bits-1) are read as negative.
-                If num > 2 ^ (bits - 1) Then
+                ' Values from 2^(bits-1) upward are read as negative.
+                If num >= 2 ^ (bits - 1) Then
                     Compliment = num - 2 ^ bits
                 Else
                     Compliment = num
