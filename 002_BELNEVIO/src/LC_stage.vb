@@ -76,10 +76,13 @@ Public Class LC_stage
             End If
             ' Freed here because drawLabel runs on every property change.
             brush.Dispose()
+            formatString.Dispose()
             textGraphic.Dispose()
         End If
 
+        Dim oldImage As Image = Me.BackgroundImage
         Me.BackgroundImage = resized
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     ''' <summary>
