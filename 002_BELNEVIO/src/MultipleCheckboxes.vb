@@ -33,6 +33,9 @@ Public Class multipleCheckboxes
     Private Sub removeControls()
         For i As Integer = 0 To checks.Length - 1
             Me.Controls.Remove(checks(i))
+            Dim oldFont As Font = checks(i).Font
+            checks(i).Dispose()
+            oldFont.Dispose()
         Next
     End Sub
 
