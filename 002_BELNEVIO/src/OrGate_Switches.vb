@@ -67,7 +67,7 @@ Public Class OrGate_Switches
 
             Using newBitmap As New Bitmap(Me.Width, Me.Height, Imaging.PixelFormat.Format32bppArgb)
                 Using g As Graphics = Graphics.FromImage(newBitmap)
-                    Dim newWire As Pen
+                    Dim newWire As Pen = Nothing
                     For i = 0 To inputs - 1
                         ' Wires are drawn only for closed inputs 0 to 4, and only when there are
                         ' 13 inputs.
@@ -88,6 +88,7 @@ Public Class OrGate_Switches
                                     newWire = New Pen(Color.Black, 1.6F)
                                     g.DrawLine(newWire, New PointF(82, 116.5), New PointF(110, 116.5))
                             End Select
+                            If newWire IsNot Nothing Then newWire.Dispose()
                         End If
                     Next
                     ' A copy is kept because the Using block disposes newBitmap.
@@ -102,7 +103,9 @@ Public Class OrGate_Switches
         Me.Controls.Remove(gate)
         For i = 0 To inputs - 1
             gate.Controls.Remove(arr_sw(i))
+            arr_sw(i).Dispose()
         Next
+        gate.Dispose()
     End Sub
     Private Sub closeSwitches()
         Dim start As Integer = closed(0)
@@ -110,6 +113,7 @@ Public Class OrGate_Switches
         ' closed(1) must be below inputs, or the location lookup throws.
         For i = start To finish
             gate.Controls.Remove(arr_sw(i))
+            arr_sw(i).Dispose()
             arr_sw(i) = New switch
             'set the switch to 'closed' position
             arr_sw(i).isPermanentlyClosed = True
