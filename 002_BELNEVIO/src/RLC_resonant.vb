@@ -102,9 +102,11 @@ Public Class RLC_resonant
         tempGraphics.DrawString(capacitanceVal & capacitanceUnit, tempFont, tempBrush, CapacitorPoint)
         tempGraphics.DrawString(inductanceVal(1) & InductorUnit, tempFont, tempBrush, LmPoint)
 
-        ' The bitmap stays in use as the background, so only the font, brush and graphics are
-        ' disposed.
+        ' The new bitmap stays in use as the background, so only the previous background, the
+        ' font, brush and graphics are disposed.
+        Dim oldImage As Image = Me.BackgroundImage
         Me.BackgroundImage = tempImage
+        If oldImage IsNot Nothing AndAlso oldImage IsNot tempImage Then oldImage.Dispose()
 
         tempFont.Dispose()
         tempBrush.Dispose()
