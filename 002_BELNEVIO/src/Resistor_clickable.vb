@@ -47,6 +47,10 @@ Public Class resistor_clickable
     ''' </summary>
     Public WithEvents popup As resistor_popup = New resistor_popup()
 
+    Private Sub disposePopup(sender As Object, e As System.EventArgs) Handles Me.Disposed
+        If popup IsNot Nothing Then popup.Dispose()
+    End Sub
+
     <System.ComponentModel.Browsable(True)> _
     Public Property Resistance() As Single
         Get
