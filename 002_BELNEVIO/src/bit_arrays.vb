@@ -77,8 +77,12 @@ Public Class bit_arrays
     End Property
     Private Sub removecontrols()
         For i = 0 To numBits - 1
+            Dim f As Font = bit_array(i).Font
             Me.Controls.Remove(bit_array(i))
             Me.Controls.Remove(labels(i))
+            bit_array(i).Dispose()
+            f.Dispose()
+            labels(i).Dispose()
         Next
     End Sub
     Private Sub adjustBits()
