@@ -97,10 +97,14 @@ Public Class button1055
     ''' shown afterwards.
     ''' </summary>
     Private Sub drawButtonImages() Handles Me.Resize, Me.SizeChanged, Me.FontChanged
+        Dim oldOriginalImage As Bitmap = originalButtonImage
+        Dim oldHoverImage As Bitmap = hoverButtonImage
         originalButtonImage = drawButtonImage(_originalButtonColor)
         hoverButtonImage = drawButtonImage(_hoverButtonColor)
 
         Me.BackgroundImage = originalButtonImage
+        oldOriginalImage?.Dispose()
+        oldHoverImage?.Dispose()
     End Sub
 
     Private Function drawButtonImage(buttonColor As Color) As Bitmap
@@ -139,17 +143,22 @@ Public Class button1055
 
 
                     'Draw String in the middle of control
-                    Dim sF As New StringFormat
-                    sF.Alignment = StringAlignment.Center
-                    sF.LineAlignment = StringAlignment.Center
-                    g.DrawString(MyBase.Text, Font, New SolidBrush(ForeColor), DisplayRectangle, sF)
+                    Using sF As New StringFormat
+                        sF.Alignment = StringAlignment.Center
+                        sF.LineAlignment = StringAlignment.Center
+                        Using textBrush As New SolidBrush(ForeColor)
+                            g.DrawString(MyBase.Text, Font, textBrush, DisplayRectangle, sF)
+                        End Using
+                    End Using
 
                 End Using
             End Using
 
         End Using
 
-        Return New Bitmap(buttonImage)
+        Dim resultImage As New Bitmap(buttonImage)
+        buttonImage.Dispose()
+        Return resultImage
 
 
     End Function
