@@ -36,11 +36,16 @@ Public Class currentMeasurement
 
         ' x = 10 starts the text just right of the 10-pixel arrow; y = 20 centres it in the
         ' 40-pixel height. Value and unit join with no space: 1.5 and "A" give "1.5A".
-        g.DrawString(_currentValue & _currentUnit, _labelFont, New SolidBrush(_labelColor), New PointF(10, 20), stringFormat)
+        Dim labelBrush As New SolidBrush(_labelColor)
+        g.DrawString(_currentValue & _currentUnit, _labelFont, labelBrush, New PointF(10, 20), stringFormat)
 
         ' A copy becomes the background so the drawing bitmap can be disposed below.
+        Dim oldImage As Image = Me.BackgroundImage
         Me.BackgroundImage = New Bitmap(bm)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
+        labelBrush.Dispose()
+        stringFormat.Dispose()
         bm.Dispose()
         g.Dispose()
     End Sub
