@@ -67,11 +67,14 @@ Public Class green_button
         g.FillPath(pBrush, gPath)
 
         ' load the bitmap as the image
+        Dim oldBg As Image = Me.BackgroundImage
         Me.BackgroundImage = bg
+        If oldBg IsNot Nothing Then oldBg.Dispose()
 
         ' clean up
         g.Dispose()
         pBrush.Dispose()
+        gPath.Dispose()
 
     End Sub
 
