@@ -14,6 +14,7 @@ Public Class halfwave_rectifier
     ''' </summary>
     Private halfwaveRectifierPicture As System.Drawing.Bitmap = New Bitmap(Me.Width, Me.Height)
     Private noLabel As Boolean = False
+    Private labelledPicture As Bitmap = Nothing
     Private _labelFont As Font = New Font("Microsoft Tai Le", 8, FontStyle.Regular)
     Private _labelColor As Color = SystemColors.HotTrack
 
@@ -65,7 +66,11 @@ Public Class halfwave_rectifier
             G.DrawString(N2, _labelFont, TextBrush, N2Position)
             G.DrawString(Resistor & "Ω", _labelFont, TextBrush, ResistancePosition)
 
+            Dim placeholder As Image = Me.BackgroundImage
             Me.BackgroundImage = halfwaveRectifierPicture
+            placeholder.Dispose()
+            If labelledPicture IsNot Nothing Then labelledPicture.Dispose()
+            labelledPicture = halfwaveRectifierPicture
 
             ' dispose of objects created above
             TextBrush.Dispose()
@@ -75,6 +80,8 @@ Public Class halfwave_rectifier
         Else
 
             Me.BackgroundImage = halfwaveRectifierPicture
+            If labelledPicture IsNot Nothing Then labelledPicture.Dispose()
+            labelledPicture = Nothing
 
         End If
 
