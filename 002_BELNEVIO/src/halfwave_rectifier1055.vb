@@ -80,7 +80,9 @@ Public Class halfwave_rectifier1055
                 G.DrawString(_TrimmedResistance & "Ω", _LabelFont, TextBrush, ResistancePosition, textformat)
             End If
 
+            Dim OldImage As Image = Me.BackgroundImage
             Me.BackgroundImage = ImageCopy
+            If OldImage IsNot Nothing AndAlso OldImage IsNot _HalfwaveRectifierPicture Then OldImage.Dispose()
 
             ' dispose of objects created above
             TextBrush.Dispose()
