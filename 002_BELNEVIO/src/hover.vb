@@ -106,8 +106,11 @@ Public Class hover
         End If
 
         ' Alpha 50 of 255 lets about a fifth of the colour show over what lies beneath.
-        g.FillPath(New SolidBrush(Color.FromArgb(50, SystemColors.HotTrack)), gp)
+        Using br As New SolidBrush(Color.FromArgb(50, SystemColors.HotTrack))
+            g.FillPath(br, gp)
+        End Using
         g.Dispose()
+        gp.Dispose()
         Return bmp
     End Function
 
@@ -132,7 +135,10 @@ Public Class hover
     End Function
 
     Private Sub resized() Handles Me.Resize
+        Dim old As Bitmap = blue
         blue = drawRoundedRectangle()
+        If Me.BackgroundImage Is old Then Me.BackgroundImage = blue
+        If old IsNot Nothing Then old.Dispose()
     End Sub
     Private Sub InitializeComponent()
         Me.SuspendLayout()
