@@ -24,6 +24,7 @@ Public Class inductor : Inherits UserControl
     Private Sub drawLabel()
         ' Rebuilt at the current size on each call. Only Rotate 0 and 1 draw a symbol; with any
         ' other value the label lands at (0,0).
+        Dim oldLabel As Bitmap = inductanceLabel
         inductanceLabel = New Bitmap(Me.Width, Me.Height)
         Dim g As Graphics = Graphics.FromImage(inductanceLabel)
         Dim labelFont As New Font("Microsoft Tai Le", 8, FontStyle.Regular)
@@ -36,7 +37,9 @@ Public Class inductor : Inherits UserControl
             Dim images As Bitmap
             Select Case rotation
                 Case 0
-                    g.DrawImage(My.Resources.ResourceManager.GetObject("inductor"), 0, 0)
+                    Using res As Bitmap = My.Resources.ResourceManager.GetObject("inductor")
+                        g.DrawImage(res, 0, 0)
+                    End Using
                     ' At the default height of 25 the label sits at y = 6.25, stored as 6.
                     labelLoc = New Point(-1, Me.Size.Height * 0.25)
                 Case 1
@@ -45,6 +48,7 @@ Public Class inductor : Inherits UserControl
                     ' At the default width of 33 the rotated symbol starts at x = 6.6, and the
                     ' label goes at y = 25 * 0.55, stored as 14.
                     g.DrawImage(images, CSng(Me.Width * 0.2), 0)
+                    images.Dispose()
                     labelLoc = New Point(0, Me.Size.Height * 0.55)
             End Select
 
@@ -55,18 +59,22 @@ Public Class inductor : Inherits UserControl
         Else
             Select Case rotation
                 Case 0
-                    g.DrawImage(My.Resources.ResourceManager.GetObject("inductor"), 0, 0)
+                    Using res As Bitmap = My.Resources.ResourceManager.GetObject("inductor")
+                        g.DrawImage(res, 0, 0)
+                    End Using
                     labelLoc = New Point(-1, Me.Size.Height * 0.25)
                 Case 1
                     Dim image As Bitmap = My.Resources.ResourceManager.GetObject("inductor")
                     image.RotateFlip(RotateFlipType.Rotate90FlipNone)
                     g.DrawImage(image, CSng(Me.Width * 0.2), 0)
+                    image.Dispose()
                     labelLoc = New Point(0, Me.Size.Height * 0.55)
             End Select
         End If
 
         ' The bitmap stays in use as the background; only the tools used to draw it are released.
         Me.BackgroundImage = inductanceLabel
+        oldLabel.Dispose()
         g.Dispose()
         labelFont.Dispose()
         stringBrush.Dispose()
