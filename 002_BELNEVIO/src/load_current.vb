@@ -150,8 +150,11 @@ Public Class load_current
         g.DrawString(loadR & " Ω", _labelFont, brush, loadR_point)   'Draw the loadR value
         g.DrawString(lightR & " Ω", _labelFont, brush, lightR_point)   'Draw the lightR value
 
+        Dim oldBm As Image = Me.BackgroundImage
         Me.BackgroundImage = bm        'Set the background as the composite image instead of plain jpg
+        If oldBm IsNot Nothing AndAlso oldBm IsNot bm Then oldBm.Dispose()
         brush.Dispose()
+        brushC.Dispose()
         g.Dispose()
     End Sub
 
