@@ -31,10 +31,14 @@ Public Class MultipleComboboxes
 
         For i As Integer = 0 To combos.Length - 1
             Me.Controls.Remove(combos(i))
+            combos(i).Dispose()
         Next
 
         For i As Integer = 0 To titles.Length - 1
+            Dim oldFont As Font = titles(i).Font
             Me.Controls.Remove(titles(i))
+            titles(i).Dispose()
+            oldFont.Dispose()
         Next
     End Sub
 
