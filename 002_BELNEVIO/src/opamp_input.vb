@@ -134,8 +134,12 @@ Public Class opamp_input
     'For when we change the image, the controls must be re-established
     Public Sub removeControls()
         Me.Controls.Remove(title)
+        title.Dispose()
         Me.Controls.Remove(opamp)
+        opamp.BackgroundImage = Nothing
+        bmp.Dispose()
         Me.Controls.Remove(dropdown)
+        dropdown.Dispose()
     End Sub
 
     'method to set the label for the current op amp
