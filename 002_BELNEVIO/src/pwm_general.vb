@@ -86,7 +86,7 @@ Public Class pwm_general
                 If (Me.Location.Y + newY) >= 0 Then
                     newY = y
                 Else
-                    newY = newY + 20
+                    newY = Math.Min(newY + 20, y)
                 End If
 
                 Me.Location = New Point(x, newY)
