@@ -191,6 +191,7 @@ Partial Public Class resistor
                             ' The rotated copy is shifted 5 px down. The label below it is centred
                             ' across the width, with its top at y 15.
                             g.DrawImage(rotated, 0, 5)
+                            rotated.Dispose()
                             labelLocation = New PointF(Convert.ToSingle(Width * 0.5), Convert.ToSingle(15))
                             format.Alignment = StringAlignment.Center
                             format.LineAlignment = StringAlignment.Near
@@ -207,7 +208,9 @@ Partial Public Class resistor
                         g.DrawString(labelText, _LabelFont, labelBrush, labelLocation, format)
                     End If
                     ' A copy is taken because canvas is disposed when the Using block ends.
+                    Dim previous As Image = BackgroundImage
                     BackgroundImage = New Bitmap(canvas)
+                    If previous IsNot Nothing AndAlso previous IsNot _ResistorImage Then previous.Dispose()
                     labelBrush.Dispose()
                 End Using
             End Using
