@@ -128,6 +128,7 @@ Partial Public Class resistor_capacitor_circuit
         ' are drawn.
         Dim canvas As New Bitmap(Width, Height)
         If parallel = False Then
+            canvas.Dispose()
             canvas = My.Resources.ResourceManager.GetObject("series_resistance_new")
             hover.Size = New Size(40, Height)
             ' The overlay covers only a 40 px strip in the middle. At the default width of 140 it
@@ -161,13 +162,17 @@ Partial Public Class resistor_capacitor_circuit
             g.DrawString(capacitanceValue(0) & capacitorUnit, _labelFont, labelBrush, capLabel1, textAlign)
             g.DrawString(capacitanceValue(3) & capacitorUnit, _labelFont, labelBrush, capLabel2, textAlign)
             ' The picture is drawn after the text, so it covers any label under its opaque pixels.
-            g.DrawImage(My.Resources.ResourceManager.GetObject("cap_and_res_parallel_new"), 0, 0)
+            Using partsImage As Image = CType(My.Resources.ResourceManager.GetObject("cap_and_res_parallel_new"), Image)
+                g.DrawImage(partsImage, 0, 0)
+            End Using
             labelBrush.Dispose()
             g.Dispose()
             hover.Size = New Size(Width, Height)
             hover.Location = New Point(0, 0)
         End If
+        Dim oldImage As Image = BackgroundImage
         BackgroundImage = canvas
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         BackgroundImageLayout = ImageLayout.None
     End Sub
     ''' <summary>
