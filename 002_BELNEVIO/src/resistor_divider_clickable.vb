@@ -109,6 +109,11 @@ Public Class resistor_divider_clickable
         popup.ShowDialog()
     End Sub
 
+    ' release the reused popup together with the divider
+    Private Sub disposePopup(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
+        popup.Dispose()
+    End Sub
+
 
     Public Event resistance_changed(ByVal sender As Object, ByVal e As EventArgs) 'send event to form when user changed Resistance
     'update the resistor value and resend resistance changed event
