@@ -33,6 +33,7 @@ Public Class rounded_panel
     ''' after this to show the overlay again.
     ''' </summary>
     Private Sub drawRoundedRectangle()
+        If Me.Width <= 0 OrElse Me.Height <= 0 Then Return
         Dim outputimage As New Bitmap(Me.Width, Me.Height) 'image to output in the end
         Dim GR As Graphics = Graphics.FromImage(outputimage) 'graphics object from that outputimage
         GR.SmoothingMode = SmoothingMode.AntiAlias 'set the smoothness of the rendering
@@ -55,9 +56,12 @@ Public Class rounded_panel
         GP.CloseFigure() ' connect last point with start
         'Update this control
         GR.FillPath(brush, GP)
+        Dim oldImage As Image = Me.BackgroundImage
         Me.BackgroundImage = outputimage 'set background property to graphic (refresh all)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         GR.Dispose()
         brush.Dispose()
+        GP.Dispose()
     End Sub
 
 #Region "Background"
@@ -119,6 +123,7 @@ Public Class rounded_panel
         Set(ByVal value As Integer)
             Edge = value
             drawRoundedRectangle()
+            overlayBackground()
             Invalidate()
         End Set
     End Property
@@ -130,6 +135,7 @@ Public Class rounded_panel
         Set(ByVal value As Color)
             panelColor = value
             drawRoundedRectangle()
+            overlayBackground()
             Invalidate()
         End Set
     End Property
