@@ -243,7 +243,9 @@ Public Class sense_resistor
                 End If
 
                 ' A further copy is needed because B is disposed when the Using block ends.
+                Dim oldImage As Image = Me.BackgroundImage
                 Me.BackgroundImage = New Bitmap(B)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End Using
         End Using
 
