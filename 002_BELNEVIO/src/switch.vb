@@ -43,6 +43,7 @@ Public Class [switch]
         If rotation = 0 Then
             Me.BackgroundImage = bmp
             Me.Size = New Point(38, 16)
+            blue.Size = New Point(Me.Width, Me.Height)
         ElseIf rotation = 1 Then
             bmp.RotateFlip(RotateFlipType.Rotate270FlipNone)
             Me.BackgroundImage = bmp
