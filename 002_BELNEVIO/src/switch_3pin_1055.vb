@@ -60,7 +60,9 @@ Public Class switch_3pin_1055
         ' The control takes the image size, so a 90 degree turn makes 37 by 32 into 32 by 37, and
         ' OnResize follows with blue.
         Me.Size = output.Size
+        Dim oldImage As Image = Me.BackgroundImage
         Me.BackgroundImage = New Bitmap(output)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         ' BackgroundImage holds a separate copy, so freeing output does not blank the control.
         output.Dispose()
     End Sub
