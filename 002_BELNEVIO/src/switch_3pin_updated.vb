@@ -61,7 +61,9 @@ Public Class switch_3pin_updated
         ' A 90 or 270 degree turn swaps the sides, so 32 wide by 37 high becomes 37 by 32. The
         ' Resize handler then refits blue.
         Me.Size = output.Size
+        Dim previous As Image = Me.BackgroundImage
         Me.BackgroundImage = New Bitmap(output)
+        If previous IsNot Nothing Then previous.Dispose()
         ' The control keeps its own copy, so output can be freed here.
         output.Dispose()
     End Sub
