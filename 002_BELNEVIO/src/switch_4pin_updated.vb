@@ -65,7 +65,9 @@ Public Class switch_4pin_updated
         ' A 90 or 270 degree turn swaps the sides, so 35 by 45 becomes 45 by 35, and OnResize then
         ' refits blue.
         Me.Size = output.Size
+        Dim oldImage As Image = Me.BackgroundImage
         Me.BackgroundImage = New Bitmap(output)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         ' The control keeps its own copy, so output can be freed.
         output.Dispose()
     End Sub
