@@ -33,6 +33,7 @@ Public Class switch_5pin
     ''' </summary>
     Private Sub switchClick() Handles MyBase.Click
 
+        Dim oldBmp As Bitmap = bmp
         Select Case state
             Case 0
                 bmp = My.Resources.ResourceManager.GetObject("switch_5pin_state1")
@@ -51,6 +52,7 @@ Public Class switch_5pin
                 Me.BackgroundImage = bmp
                 state = 0
         End Select
+        If oldBmp IsNot Nothing AndAlso oldBmp IsNot bmp Then oldBmp.Dispose()
 
 
     End Sub
