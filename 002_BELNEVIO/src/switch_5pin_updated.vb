@@ -101,10 +101,9 @@ Public Class switch_5pin_updated
                 'print the state value at the top right corner of the switch
                 g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAliasGridFit
 
-                ' The enum converts to its number, so 0 to 3 is drawn. x is the control's current
-                ' Width, taken before Size is reset to the image below, and Far alignment ends the
-                ' text at that point.
-                g.DrawString(_SwitchState, debugFont, SystemBrushes.HotTrack, New PointF(Width, 0), debugFormat)
+                ' The enum converts to its number, so 0 to 3 is drawn. x is the rotated image's
+                ' width, and Far alignment ends the text at the image's right edge.
+                g.DrawString(_SwitchState, debugFont, SystemBrushes.HotTrack, New PointF(switchImage.Width, 0), debugFormat)
 
             End Using
         End If
@@ -114,7 +113,9 @@ Public Class switch_5pin_updated
         ' height. The Resize handler then stretches the overlay to match.
         Size = switchImage.Size
         ' BackgroundImage gets its own copy so the working bitmap can be disposed right after.
+        Dim oldImage As Image = BackgroundImage
         BackgroundImage = New Bitmap(switchImage)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         switchImage.Dispose()
     End Sub
