@@ -162,7 +162,9 @@ Public Class topology_primary
         g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
 
         g.DrawString(voltage & " V", label_font, label_brush, label_location)
+        Dim oldPic As Image = Me.BackgroundImage
         Me.BackgroundImage = pic
+        If oldPic IsNot Nothing AndAlso oldPic IsNot pic Then oldPic.Dispose()
         Me.BackgroundImageLayout = ImageLayout.None
 
         label_font.Dispose()
