@@ -138,7 +138,9 @@ Public Class topology_primary1055
                     tempgraph.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
                     tempgraph.DrawString(CStr(voltage) + " V", _labelFont, b, drawLoc)
                     ' Copied again because temp is disposed when the Using block ends.
+                    Dim oldImage As Image = BackgroundImage
                     BackgroundImage = New Bitmap(temp)
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
                     BackgroundImageLayout = ImageLayout.None
                 End Using
             End Using
