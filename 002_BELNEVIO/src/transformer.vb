@@ -18,6 +18,7 @@ Public Class transformer
     Private noLabel As Boolean = False
     Private _LabelFont As Font = New Font("Microsoft Tai Le", 8, FontStyle.Regular)
     Private _LabelColor As Color = System.Drawing.SystemColors.HotTrack
+    Private labelBitmap As Bitmap = Nothing
 
     Public Sub New()
 
@@ -54,10 +55,14 @@ Public Class transformer
             graph.DrawString(N1, _LabelFont, brush, loc1, format)
             graph.DrawString(N2, _LabelFont, brush, loc2, format)
             Me.BackgroundImage = CType(N1N2Bitmap, Bitmap)
+            If labelBitmap IsNot Nothing Then labelBitmap.Dispose()
+            labelBitmap = N1N2Bitmap
             brush.Dispose()
             graph.Dispose()
         Else
             Me.BackgroundImage = CType(transformerPicture, Bitmap)
+            If labelBitmap IsNot Nothing Then labelBitmap.Dispose()
+            labelBitmap = Nothing
         End If
     End Sub
 
@@ -68,6 +73,7 @@ Public Class transformer
         End Get
         Set(ByVal value As Integer)
             N1 = value
+            If transformerPicture IsNot Nothing Then transformerPicture.Dispose()
             Select Case type
                 Case transformerType.CENTER_TAP
                     transformerPicture = CType(My.Resources.ResourceManager.GetObject("centertappedtransformer_new"), Bitmap)
@@ -88,6 +94,7 @@ Public Class transformer
         End Get
         Set(ByVal value As Integer)
             N2 = value
+            If transformerPicture IsNot Nothing Then transformerPicture.Dispose()
             Select Case type
                 Case transformerType.CENTER_TAP
                     transformerPicture = CType(My.Resources.ResourceManager.GetObject("centertappedtransformer_new"), Bitmap)
