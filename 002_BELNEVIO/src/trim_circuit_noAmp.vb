@@ -154,8 +154,8 @@ Public Class trim_circuit_noAmp
         Set(ByVal value() As String)
             labelTexts = value
             If Not labelTexts Is Nothing Then
-                ' Needs at least four entries. Any extra entries are ignored.
-                For j = 0 To labels.Length - 1
+                ' Uses up to four entries. Any extra entries are ignored.
+                For j = 0 To Math.Min(labels.Length, labelTexts.Length) - 1
                     set_label(j, labelTexts(j))
                 Next
             End If
@@ -172,7 +172,7 @@ Public Class trim_circuit_noAmp
         Set(ByVal value() As String)
             comboItems = value
             If Not comboItems Is Nothing Then
-                For j = 0 To combos.Length - 1
+                For j = 0 To Math.Min(combos.Length, comboItems.Length) - 1
                     ' Each entry is a comma-separated list, so "1,2,4" adds three items to that
                     ' dropdown.
                     Dim dropString As String() = Split(comboItems(j), ",")
