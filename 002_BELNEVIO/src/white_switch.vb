@@ -42,16 +42,19 @@ Public Class white_switch
     Private bmp As Bitmap
     Private Sub set_rotation()
 
+        Dim old As Bitmap = bmp
         bmp = My.Resources.white_closed_switch
         If rotation = 0 Then
             Me.BackgroundImage = bmp
             Me.Size = New Point(38, 16)
+            blue.Size = New Point(Me.Width, Me.Height)
         ElseIf rotation = 1 Then
             bmp.RotateFlip(RotateFlipType.Rotate270FlipNone)
             Me.BackgroundImage = bmp
             Me.Size = New Point(16, 38)
             blue.Size = New Point(Me.Width, Me.Height)
         End If
+        release_old(old)
         ' set_rotation always shows the closed picture, so the state is reset to closed or locked
         ' to match.
         If closed = True Then
@@ -78,6 +81,7 @@ Public Class white_switch
 
     End Sub
     Private Sub Open()
+        Dim old As Bitmap = bmp
         bmp = My.Resources.white_opened_switch
         If rotation = 0 Then
             Me.BackgroundImage = bmp
@@ -91,9 +95,11 @@ Public Class white_switch
         Me.BackColor = Color.Transparent
 
         state = 0
+        release_old(old)
 
     End Sub
     Private Sub Close()
+        Dim old As Bitmap = bmp
         bmp = My.Resources.white_closed_switch
         If rotation = 0 Then
             Me.BackgroundImage = bmp
@@ -115,7 +121,13 @@ Public Class white_switch
             state = 1
 
         End If
+        release_old(old)
 
+    End Sub
+    Private Sub release_old(ByVal old As Bitmap)
+        If old IsNot Nothing AndAlso old IsNot Me.BackgroundImage Then
+            old.Dispose()
+        End If
     End Sub
     Dim tp As New ToolTip
     Private Sub switch_click() Handles Me.Click
