@@ -15,9 +15,9 @@ Public Class BitLabel
 
         Me.ForeColor = Color.FromArgb(192, 0, 0)
         Me.Font = New Font("Microsoft YaHei", 15.75!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        MessageBox.Show(Me.Text)
+        System.Diagnostics.Debug.WriteLine(Me.Text)
         Me.Text = _BitValue.ToString
-        MessageBox.Show(Me.Text)
+        System.Diagnostics.Debug.WriteLine(Me.Text)
     End Sub
     Private _BitValue As Integer = 0
     Public Sub Flip()
@@ -77,7 +77,7 @@ Public Class BitLabel
             Return MyBase.AutoSize
         End Get
         Set(ByVal value As Boolean)
-            MessageBox.Show("setting autosize...")
+            System.Diagnostics.Debug.WriteLine("setting autosize...")
             MyBase.AutoSize = value
         End Set
     End Property
@@ -103,7 +103,7 @@ Public Class BitLabel
     ''' Runs on every text change, including each Flip and each Value set.
     ''' </summary>
     Public Sub resizeControl() Handles MyBase.TextChanged
-        MessageBox.Show("RESIZED")
-        MessageBox.Show(Text + "...")
+        System.Diagnostics.Debug.WriteLine("RESIZED")
+        System.Diagnostics.Debug.WriteLine(Text + "...")
     End Sub
 End Class
