@@ -144,15 +144,15 @@ Public Class BlackboxIndicatorBar
         Set(value As Double)
             _indicatorMinValue = value
 
+            ' Keeps min no greater than max.
+            If _indicatorMinValue > _indicatorMaxValue Then
+                indicatorMaxValue = _indicatorMinValue
+            End If
+
             ' Moving min above the value pulls the value up through its property, so the clamp
             ' runs again.
             If _indicatorMinValue > _indicatorValue Then
                 indicatorValue = _indicatorMinValue
-            End If
-
-            ' Keeps min no greater than max.
-            If _indicatorMinValue > _indicatorMaxValue Then
-                indicatorMaxValue = _indicatorMinValue
             End If
 
             drawIndicatorBar()
@@ -251,9 +251,9 @@ Public Class BlackboxIndicatorBar
             ' limit of 0 turns the upper check off.
             indicatorBarGradientColorStart = FaultColor1
             indicatorBarGradientColorEnd = FaultColor2
-        ElseIf (((_indicatorValue < _indicatorHighFaultValue) And (_indicatorValue > _indicatorHighWarnValue)) And _indicatorHighWarnValue <> 0) Or ((_indicatorValue > _indicatorLowFaultValue) And (_indicatorValue < _indicatorLowWarnValue)) Then
-            ' Warning when strictly between high warn and high fault, or strictly between low
-            ' fault and low warn. A high warn limit of 0 turns the upper side off. With the
+        ElseIf (((_indicatorValue <= _indicatorHighFaultValue) And (_indicatorValue > _indicatorHighWarnValue)) And _indicatorHighWarnValue <> 0) Or ((_indicatorValue >= _indicatorLowFaultValue) And (_indicatorValue < _indicatorLowWarnValue)) Then
+            ' Warning when above high warn up to and including high fault, or from low fault
+            ' inclusive up to below low warn. A high warn limit of 0 turns the upper side off. With the
             ' defaults, 70 is warning and 80 is fault.
             indicatorBarGradientColorStart = WarningColor1
             indicatorBarGradientColorEnd = WarningColor2
@@ -291,9 +291,14 @@ Public Class BlackboxIndicatorBar
         CurrentGraphics.DrawString(Math.Round(_indicatorValue, 3).ToString + " " + _indicatorUnit, _indicatorFont, Brushes.Black, Me.Width - _rightIndicatorBarMargin - measured.Width, 2.5)
 
         ' The background keeps a copy, so the working bitmap can be disposed below.
+        Dim previousBackground As Image = BackgroundImage
         BackgroundImage = New Bitmap(outputPicture)
+        If previousBackground IsNot Nothing Then previousBackground.Dispose()
         outputPicture.Dispose()
         CurrentGraphics.Dispose()
+        barColorFillBrush.Dispose()
+        barPath.Dispose()
+        stringFormat.Dispose()
     End Sub
 
     Protected Overrides ReadOnly Property CreateParams() As CreateParams
