@@ -32,6 +32,7 @@ Public Class GPIOPinLabel
 
         CurrentGraphics.SmoothingMode = SmoothingMode.AntiAlias
         CurrentGraphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
+        CurrentGraphics.Clear(_BackgroundColor)
 
         'Define a string format for the centered numbers and configure it.
         Dim stringFormat As New StringFormat()
@@ -42,11 +43,16 @@ Public Class GPIOPinLabel
         ' centre of (37.5, 15).
         Dim centerPoint As PointF = New PointF(Width / 2, Height / 2)
 
-        CurrentGraphics.DrawString(_PinName, _NameFont, New SolidBrush(_NameColor), centerPoint, stringFormat)
+        Using nameBrush As New SolidBrush(_NameColor)
+            CurrentGraphics.DrawString(_PinName, _NameFont, nameBrush, centerPoint, stringFormat)
+        End Using
 
         ' The background keeps a copy, so the working bitmap can be disposed below.
+        Dim oldImage As Image = BackgroundImage
         BackgroundImage = New Bitmap(GPIOPinPicure)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
+        stringFormat.Dispose()
         GPIOPinPicure.Dispose()
         CurrentGraphics.Dispose()
     End Sub
