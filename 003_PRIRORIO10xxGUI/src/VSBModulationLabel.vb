@@ -63,8 +63,8 @@ Public Class VSBModulationLabel
 
     ' executed on control resize
     Private Sub Resize_Handler(sender As Object, e As EventArgs) Handles Me.Resize
-        ' Width and Height must both be above zero here, because DrawLabel builds a bitmap of
-        ' exactly that size.
+        ' DrawLabel skips drawing unless Width and Height are both above zero, because it builds
+        ' a bitmap of exactly that size.
         DrawLabel()
     End Sub
 
@@ -73,6 +73,8 @@ Public Class VSBModulationLabel
 
     ' Draws the label
     Public Sub DrawLabel()
+
+        If Me.Width <= 0 OrElse Me.Height <= 0 Then Exit Sub
 
         ' create bitmap to draw to
         Using b As New Bitmap(Me.Width, Me.Height)
@@ -103,7 +105,9 @@ Public Class VSBModulationLabel
                         End If
 
                         ' set the background image
+                        Dim oldImage As Image = Me.BackgroundImage
                         Me.BackgroundImage = New Bitmap(b)
+                        If oldImage IsNot Nothing Then oldImage.Dispose()
 
                     End Using
                 End Using
