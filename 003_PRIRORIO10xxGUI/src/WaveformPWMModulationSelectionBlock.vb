@@ -52,10 +52,10 @@ Public Class WaveformPWMModulationSelectionBlock
             If _AuxEnabled Then
                 Me.Controls.Add(AUX_PWMModulation)
                 AUX_PWMModulation.Visible = True
-                ' Placed below SR2 from SR2's current position, plus a further 55. With the
-                ' designer layout SR2 is at 275 and 55 high, so AUX goes to 275 + 55 + 55 = 385.
+                ' Placed directly below SR2 from SR2's current position. With the
+                ' designer layout SR2 is at 275 and 55 high, so AUX goes to 275 + 55 = 330.
                 ' With AutoSize set to GrowAndShrink, the block then grows to take in AUX.
-                AUX_PWMModulation.Location = New Point(0, SR2_PWMModulation.Location.Y + SR2_PWMModulation.Height + 55)
+                AUX_PWMModulation.Location = New Point(0, SR2_PWMModulation.Location.Y + SR2_PWMModulation.Height)
             Else
                 ' AUX is removed from Controls as well as hidden, so it no longer counts toward
                 ' the block's auto-sized area. The field still holds the control, so its edge
