@@ -419,7 +419,9 @@ Public Class WaveformSettings1046
         ' The annotations live in the background image, so the waveform, checkbox and buttons are
         ' drawn over them. Only the strip left of the waveform (x 0 to 130) and the area right of
         ' the buttons (x 774 and beyond) show annotation text.
+        Dim oldImage As Image = Me.BackgroundImage
         Me.BackgroundImage = bm
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
     ''' <summary>
