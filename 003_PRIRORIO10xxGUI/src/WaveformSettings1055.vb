@@ -393,7 +393,9 @@ Public Class WaveformSettings1055
             End Using
         End Using
         ' Assigned after the Using blocks so only the surviving copy is kept.
+        Dim previousImage As Image = BackgroundImage
         BackgroundImage = annotatedImage
+        If previousImage IsNot Nothing Then previousImage.Dispose()
     End Sub
 
     Private Sub chkbx_EnableWaveform_Handler(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkbx_EnableWaveform.CheckedChanged
