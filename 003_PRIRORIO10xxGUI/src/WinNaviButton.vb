@@ -73,10 +73,14 @@ Public Class WinNaviButton
     ''' resets the control to the plain image until the next MouseEnter.
     ''' </summary>
     Private Sub drawButtonImages() Handles MyBase.Resize, MyBase.SizeChanged, MyBase.FontChanged
+        Dim oldOriginalImage As Bitmap = originalButtonImage
+        Dim oldHoverImage As Bitmap = hoverButtonImage
         originalButtonImage = drawButtonImage(_originalButtonColor)
         hoverButtonImage = drawButtonImage(_hoverButtonColor)
 
         Me.BackgroundImage = originalButtonImage
+        If oldOriginalImage IsNot Nothing Then oldOriginalImage.Dispose()
+        If oldHoverImage IsNot Nothing Then oldHoverImage.Dispose()
     End Sub
 
 
@@ -112,18 +116,23 @@ Public Class WinNaviButton
                     'Path ausfüllen
                     g.FillPath(b, path)
 
-                    Dim sf As New StringFormat
-                    sf.Alignment = StringAlignment.Center
-                    sf.LineAlignment = StringAlignment.Center
+                    Using sf As New StringFormat
+                        sf.Alignment = StringAlignment.Center
+                        sf.LineAlignment = StringAlignment.Center
 
-                    ' Drawn after the fill so the text sits on top, centred both ways.
-                    g.DrawString(MyBase.Text, Me.Font, New SolidBrush(Me.ForeColor), Me.DisplayRectangle, sf)
+                        ' Drawn after the fill so the text sits on top, centred both ways.
+                        Using textBrush As New SolidBrush(Me.ForeColor)
+                            g.DrawString(MyBase.Text, Me.Font, textBrush, Me.DisplayRectangle, sf)
+                        End Using
+                    End Using
 
                 End Using
             End Using
         End Using
 
-        Return New Bitmap(retVal)
+        Dim copyVal As New Bitmap(retVal)
+        retVal.Dispose()
+        Return copyVal
     End Function
 
     Private Function GetLeftUpper(ByVal e As Integer) As Rectangle
