@@ -59,6 +59,14 @@ Public Class WinNaviButtonContainer
     'Catchup handler if adding buttons to the container on-the-fly is necessary.
     Private Sub UpdateButtonContainer()
         Dim tempLocX As Integer
+
+        'Release the buttons of any earlier name list before building the new row
+        For Each OldButton In _WinNaviButtonArray
+            RemoveHandler OldButton.Click, AddressOf WinNaviButton_Handler
+            Me.Controls.Remove(OldButton)
+            OldButton.Dispose()
+        Next
+        _WinNaviButtonArray.Clear()
   
         For IntIdx = 0 To _WinNaviButtonNames.Count - 1
             'Add button elements to the array
@@ -99,8 +107,8 @@ Public Class WinNaviButtonContainer
 
     Public Sub AddButton(ByVal ButtonName As String)
         _WinNaviButtonNames.Add(ButtonName)
-        ' IndexOf finds the first match, so a repeated name takes the earlier button's slot.
-        Dim NewIDX = _WinNaviButtonNames.IndexOf(ButtonName)
+        ' The new button always takes the last slot, even when its name is repeated.
+        Dim NewIDX = _WinNaviButtonNames.Count - 1
 
         'Add button elements to the array
         _WinNaviButtonArray.Add(New WinNaviButton)
@@ -125,7 +133,9 @@ Public Class WinNaviButtonContainer
             _WinNaviButtonNames.RemoveAt(RemoveIdx)
 
             'Remove the NaviButton from the list
+            RemoveHandler _WinNaviButtonArray(RemoveIdx).Click, AddressOf WinNaviButton_Handler
             Me.Controls.Remove(_WinNaviButtonArray(RemoveIdx))
+            _WinNaviButtonArray(RemoveIdx).Dispose()
             _WinNaviButtonArray.RemoveAt(RemoveIdx)
         End If
 
