@@ -64,10 +64,14 @@ Public Class addlSettingsBar
     ''' image, even if the mouse is over the control.
     ''' </summary>
     Private Sub generateBackgroundImages()
-        noHoverBackgroundImage = New Bitmap(generateBackgroundImage(Color.White))
-        hoverBackgroundimage = New Bitmap(generateBackgroundImage(SystemColors.HotTrack))
+        Dim oldNoHover = noHoverBackgroundImage
+        Dim oldHover = hoverBackgroundimage
+        noHoverBackgroundImage = generateBackgroundImage(Color.White)
+        hoverBackgroundimage = generateBackgroundImage(SystemColors.HotTrack)
 
         MyBase.BackgroundImage = noHoverBackgroundImage
+        If oldNoHover IsNot Nothing Then oldNoHover.Dispose()
+        If oldHover IsNot Nothing Then oldHover.Dispose()
     End Sub
 
     Private Function generateBackgroundImage(fontColor As Color) As Bitmap
@@ -89,14 +93,16 @@ Public Class addlSettingsBar
         ' Starting one pixel outside the bitmap makes sure the fill reaches every edge.
         bibG.FillRectangle(backgroundColor, -1, -1, Width + 1, Height + 1)
 
+        Dim textBrush As New SolidBrush(fontColor)
+
         If _RotationAngle <> 0 Then
             ' With centred StringFormat the text is centred on the origin, so moving the origin to
             ' the middle (13.5, 154 at the default 27 x 308) keeps the rotated text centred.
             bibG.TranslateTransform(Width / 2, Height / 2)
             bibG.RotateTransform(_RotationAngle)
-            bibG.DrawString(_drawText, Font, New SolidBrush(fontColor), New Point(0, 0), sf)
+            bibG.DrawString(_drawText, Font, textBrush, New Point(0, 0), sf)
         Else
-            bibG.DrawString(_drawText, Font, New SolidBrush(fontColor), New Point(Width / 2, Height / 2), sf)
+            bibG.DrawString(_drawText, Font, textBrush, New Point(Width / 2, Height / 2), sf)
         End If
 
 
@@ -104,6 +110,8 @@ Public Class addlSettingsBar
         Dim bb = New Bitmap(bibMAP)
 
         backgroundColor.Dispose()
+        textBrush.Dispose()
+        sf.Dispose()
         bibG.Dispose()
         bibMAP.Dispose()
 
