@@ -111,20 +111,37 @@ Public Class blackboxIndicatorFlag
 
         ' Text starts one margin after the flag, at x = 3 + 24 + 3 = 30. Its top is raised by half
         ' its measured height to centre it.
-        currentGraphics.DrawString(_flagName, _flagNameFont, New SolidBrush(_flagNameColor), New PointF(_flagLeftMargin + _flagWidth + _flagLeftMargin, backgroundVerticalEdge - runTextSizeF.Height / 2))
+        Dim flagNameBrush As New SolidBrush(_flagNameColor)
+        currentGraphics.DrawString(_flagName, _flagNameFont, flagNameBrush, New PointF(_flagLeftMargin + _flagWidth + _flagLeftMargin, backgroundVerticalEdge - runTextSizeF.Height / 2))
 
         ' Returns a copy, so the working bitmap can be disposed below.
         Dim flagImage As New Bitmap(outputPicture)
 
         outputPicture.Dispose()
         currentGraphics.Dispose()
+        flagNameBrush.Dispose()
+        runTextStringFormat.Dispose()
+        flagBackgroundBrush.Dispose()
+        backgroundRectanglePath.Dispose()
 
         Return flagImage
     End Function
 
     Private Sub drawBackgroundImages()
+        Dim previousGreenImage As Image = _greenFlagBackgroundImage
+        Dim previousRedImage As Image = _redFlagBackgroundImage
         _greenFlagBackgroundImage = drawIndicatorFlag(_greenFlagGradientStartColor, _greenFlagGradientEndColor)
         _redFlagBackgroundImage = drawIndicatorFlag(_redFlagGradientStartColor, _redFlagGradientEndColor)
+        If previousGreenImage IsNot Nothing Then previousGreenImage.Dispose()
+        If previousRedImage IsNot Nothing Then previousRedImage.Dispose()
+    End Sub
+
+    Protected Overrides Sub OnResize(e As EventArgs)
+        MyBase.OnResize(e)
+        If Width > 0 AndAlso Height > 0 Then
+            drawBackgroundImages()
+            setBackgroundImage()
+        End If
     End Sub
 
     Private Sub setBackgroundImage()
