@@ -91,6 +91,7 @@ Public Class flagBlocks
         If Not _firstLoad Then
             For x = 0 To flagsName.Length - 1
                 Me.Controls.Remove(_flagsArray(x))
+                _flagsArray(x).Dispose()
             Next
         End If
     End Sub
