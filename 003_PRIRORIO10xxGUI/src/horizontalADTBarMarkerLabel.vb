@@ -172,15 +172,23 @@ Public Class horizontalADTBarMarkerLabel
         frame.AddLines(point)
         frame.CloseFigure()
 
-        emptyMarkerLabel.FillPath(New SolidBrush(Drawing.Color.FromArgb(255, 245, 245, 245)), frame)
+        Using fillBrush As New SolidBrush(Drawing.Color.FromArgb(255, 245, 245, 245))
+            emptyMarkerLabel.FillPath(fillBrush, frame)
+        End Using
         If _borderWidth > 0 Then
-            emptyMarkerLabel.DrawPath(New Pen(Brushes.DarkGray, _borderWidth), frame)
+            Using borderPen As New Pen(Brushes.DarkGray, _borderWidth)
+                emptyMarkerLabel.DrawPath(borderPen, frame)
+            End Using
         End If
 
         ' Kept text-free so each text redraw starts from a clean frame instead of drawing over old
         ' text.
+        Dim previousBackground As Image = Me.BackgroundImage
+        Dim previousEmptyBackground As Image = _emptyMarkerLabelBackground
         _emptyMarkerLabelBackground = emptyMarkerLabelBackground
         Me.BackgroundImage = _emptyMarkerLabelBackground
+        If previousBackground IsNot Nothing AndAlso previousBackground IsNot previousEmptyBackground Then previousBackground.Dispose()
+        If previousEmptyBackground IsNot Nothing Then previousEmptyBackground.Dispose()
 
         frame.Dispose()
         emptyMarkerLabel.Dispose()
@@ -208,10 +216,12 @@ Public Class horizontalADTBarMarkerLabel
 
         ' Selection overrides the marker type colour.
         If Not _selected Then
-            markerLabel.DrawString(valueDoubleNumberString, _markerFont, returnMarkerBrush(_markerType),
-                                   New Point(Me.Width - _widthOffset, Me.Height / 2), myStringFormat)
-            markerLabel.DrawString(nameLabelString, _markerFont, returnMarkerBrush(_markerType),
-                                   New Point(Me.Width - _widthOffset - valueStringLength.Width, Me.Height / 2), myStringFormat)
+            Using markerBrush As Brush = returnMarkerBrush(_markerType)
+                markerLabel.DrawString(valueDoubleNumberString, _markerFont, markerBrush,
+                                       New Point(Me.Width - _widthOffset, Me.Height / 2), myStringFormat)
+                markerLabel.DrawString(nameLabelString, _markerFont, markerBrush,
+                                       New Point(Me.Width - _widthOffset - valueStringLength.Width, Me.Height / 2), myStringFormat)
+            End Using
         Else
             markerLabel.DrawString(valueDoubleNumberString, _markerFont, Brushes.SeaGreen,
                                    New Point(Me.Width - _widthOffset, Me.Height / 2), myStringFormat)
@@ -219,8 +229,11 @@ Public Class horizontalADTBarMarkerLabel
                                    New Point(Me.Width - _widthOffset - valueStringLength.Width, Me.Height / 2), myStringFormat)
         End If
 
+        Dim previousBackground As Image = Me.BackgroundImage
         Me.BackgroundImage = markerLabelWithText
+        If previousBackground IsNot Nothing AndAlso previousBackground IsNot _emptyMarkerLabelBackground Then previousBackground.Dispose()
 
+        myStringFormat.Dispose()
         markerLabel.Dispose()
     End Sub
 
