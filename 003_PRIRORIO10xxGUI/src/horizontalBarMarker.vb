@@ -32,14 +32,15 @@ Partial Public Class horizontalBarMarker
             Return _markerType
         End Get
         Set(value As markerEnum)
-            ' MAX_RANGE is always hidden, and NOMINAL is hidden when not interactable. No branch
-            ' here sets Visible back to True.
+            ' MAX_RANGE is always hidden, and NOMINAL is hidden when not interactable. Every other
+            ' case shows the marker again.
             _markerType = value
             If _markerType = markerEnum.MAX_RANGE Then
                 Visible = False
             ElseIf _markerType = markerEnum.NOMINAL And _interactable = False Then
                 Visible = False
             Else
+                Visible = True
                 drawMarker()
             End If
 
@@ -93,6 +94,7 @@ Partial Public Class horizontalBarMarker
             ElseIf _markerType = markerEnum.NOMINAL And _interactable = False Then
                 Visible = False
             Else
+                Visible = True
                 drawMarker()
             End If
         End Set
@@ -159,7 +161,9 @@ Partial Public Class horizontalBarMarker
 
             ' The bitmap stays in use as the BackgroundImage, so it is not disposed with the
             ' Graphics and pen.
+            Dim oldImage As Image = BackgroundImage
             BackgroundImage = bibmap
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             bibg.Dispose()
             bibpen.Dispose()
         End If
