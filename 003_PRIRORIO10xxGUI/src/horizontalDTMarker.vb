@@ -67,6 +67,7 @@ Public Class horizontalDTMarker
         Dim backgroundImageBitmap As Bitmap = New Bitmap(Me.Width, Me.Height, Imaging.PixelFormat.Format32bppArgb)
         Dim backgroundImageGraphics As Graphics = Graphics.FromImage(backgroundImageBitmap)
         Dim outlinePath As GraphicsPath = New GraphicsPath
+        Dim fillBrush As New SolidBrush(fillColor)
         ' These corners cover the whole control, for example (0,0), (20,0), (20,4) and (0,4) for
         ' the default 20 x 4.
         Dim points() As PointF = {New PointF(0, 0), New PointF(Me.Width, 0), New PointF(Me.Width, Me.Height), New PointF(0, Me.Height)}
@@ -75,8 +76,11 @@ Public Class horizontalDTMarker
         outlinePath.AddLines(points)
         outlinePath.CloseFigure()
 
-        backgroundImageGraphics.FillPath(New SolidBrush(fillColor), outlinePath)
-        Return New Bitmap(backgroundImageBitmap)
+        backgroundImageGraphics.FillPath(fillBrush, outlinePath)
+        fillBrush.Dispose()
+        outlinePath.Dispose()
+        backgroundImageGraphics.Dispose()
+        Return backgroundImageBitmap
     End Function
 
     Protected Overrides ReadOnly Property CreateParams() As System.Windows.Forms.CreateParams
