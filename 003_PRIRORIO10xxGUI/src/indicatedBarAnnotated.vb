@@ -126,7 +126,9 @@ Public Class indicatedBarAnnotated
         annotationGraphics.DrawString(_measurementName, _annotationFont, Brushes.Black, New Rectangle(New Point(0, IndicatorBar1.Location.Y + IndicatorBar1.Height), New Point(Me.Width, Me.Height - IndicatorBar1.Location.Y + IndicatorBar1.Height)), centerTopStringFormat)
 
         ' Assigns a copy because annotationBitmap is disposed below.
+        Dim previousBackground As Image = Me.BackgroundImage
         Me.BackgroundImage = New Bitmap(annotationBitmap)
+        If previousBackground IsNot Nothing Then previousBackground.Dispose()
 
         annotationGraphics.Dispose()
         annotationBitmap.Dispose()
