@@ -71,8 +71,8 @@ Public Class indicatorBar
             Return _minValue
         End Get
         Set(ByVal value As Single)
-            ' A minimum above the maximum is clamped to one below it.
-            If _maxValue < value Then
+            ' A minimum at or above the maximum is clamped to one below it.
+            If _maxValue <= value Then
                 _minValue = _maxValue - 1
             ElseIf value > _measurementValue Then
                 _minValue = value
@@ -141,7 +141,9 @@ Public Class indicatorBar
 
         g.Dispose()
         pen.Dispose()
+        Dim oldBackground As Image = Me.BackgroundImage
         Me.BackgroundImage = New Bitmap(bmp)
+        If oldBackground IsNot Nothing Then oldBackground.Dispose()
         bmp.Dispose()
     End Sub
 
@@ -177,9 +179,11 @@ Public Class indicatorBar
 
         g.SmoothingMode = SmoothingMode.AntiAlias
         g.FillPath(brush, path)
+        path.Dispose()
         g.Dispose()
         brush.Dispose()
 
+        If _indicatorBarImageInProgress IsNot Nothing Then _indicatorBarImageInProgress.Dispose()
         _indicatorBarImageInProgress = New Bitmap(bmp)
         bmp.Dispose()
 
