@@ -56,12 +56,22 @@ Public Class verticalDTMarker
     End Sub
 
     ''' <summary>
-    ''' Images are drawn at the current size, so both are rebuilt on every resize. Width and Height
-    ''' must be positive or the Bitmap constructor throws.
+    ''' Images are drawn at the current size, so both are rebuilt on every resize. A zero Width or
+    ''' Height keeps the old images, since the Bitmap constructor rejects it.
     ''' </summary>
     Private Sub drawBackgroundImagesOnResize() Handles Me.Resize
+        If Width <= 0 OrElse Height <= 0 Then Return
+        Dim oldInactiveImage As Bitmap = _inactiveBackgroundImage
+        Dim oldHoverImage As Bitmap = _hoverBackgroundImage
         _inactiveBackgroundImage = drawBackgroundImage(_inactiveColor)
         _hoverBackgroundImage = drawBackgroundImage(_hoverColor)
+        If oldHoverImage IsNot Nothing AndAlso BackgroundImage Is oldHoverImage Then
+            BackgroundImage = _hoverBackgroundImage
+        ElseIf oldInactiveImage IsNot Nothing AndAlso BackgroundImage Is oldInactiveImage Then
+            BackgroundImage = _inactiveBackgroundImage
+        End If
+        If oldInactiveImage IsNot Nothing Then oldInactiveImage.Dispose()
+        If oldHoverImage IsNot Nothing Then oldHoverImage.Dispose()
     End Sub
 
     Private Function drawBackgroundImage(ByVal fillColor As Color)
@@ -79,10 +89,16 @@ Public Class verticalDTMarker
         RoundedArea.StartFigure()
         RoundedArea.AddLines(filledRectanglePoints)
         RoundedArea.CloseFigure()
-        gp_0.FillPath(New SolidBrush(fillColor), RoundedArea)
+        Using fillBrush As New SolidBrush(fillColor)
+            gp_0.FillPath(fillBrush, RoundedArea)
+        End Using
+        gp_0.Dispose()
+        RoundedArea.Dispose()
 
         'return bitmap as output
-        Return New Bitmap(imageBouldersbackground)
+        Dim outputImage As New Bitmap(imageBouldersbackground)
+        imageBouldersbackground.Dispose()
+        Return outputImage
     End Function
 
     Protected Overrides ReadOnly Property CreateParams() As CreateParams
