@@ -128,7 +128,7 @@ Module md_GUI_Enviornment
             ' Readings".
             Case "Indicators"
                 'use the Name to get the "Dev"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Flags and Readings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Flags and Readings"
                 'Check if the window exist
                 For Each frm As Form In frm_Main.MdiChildren
                     ' The title text is the only key for finding an open window. Two cases that
@@ -176,7 +176,7 @@ Module md_GUI_Enviornment
             ' window list once, however often the window is reopened.
             Case "Setup"
 
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Setup"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Setup"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -210,7 +210,7 @@ Module md_GUI_Enviornment
                 End If
 
             Case "Registers"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Register Map"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Register Map"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -239,7 +239,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "Voltage_Settings"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Voltage Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Voltage Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -269,7 +269,7 @@ Module md_GUI_Enviornment
                 End If
 
             Case "Filter_Settings"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Filter Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Filter Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -298,7 +298,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "Monitor"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Monitor"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Monitor"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -327,7 +327,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "PWM SR"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: PWM & SR Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: PWM & SR Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -356,7 +356,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "PWM SR Res"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: PWM & SR Settings (Res)"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: PWM & SR Settings (Res)"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -385,7 +385,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "CS1"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: CS1 Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: CS1 Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -414,7 +414,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "CS2"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: CS2 Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: CS2 Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -443,7 +443,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "OrFET"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: OrFET Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: OrFET Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -472,7 +472,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "Share"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Share Bus Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Share Bus Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -501,7 +501,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "Flags"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Flag Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Flag Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -530,7 +530,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "General"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: General Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: General Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -559,7 +559,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "Adaptive_Settings"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Adaptive Dead Time Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Adaptive Dead Time Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -588,7 +588,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "PGOOD_Settings"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: PGOOD Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: PGOOD Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -617,7 +617,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "Secret"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Secret Settings"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Secret Settings"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -646,7 +646,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "Scope"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Scope"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Scope"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -675,7 +675,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "EEPROM"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: EEPROM Access"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: EEPROM Access"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
@@ -704,7 +704,7 @@ Module md_GUI_Enviornment
                     frm_Win_Navi.Add_Win(window_Title)
                 End If
             Case "Checksum"
-                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Trim(Str(Hex(Device_Address(id, 2)))) & "h: Checksum"
+                window_Title = ".." & Trim(Str(Device_Address(id, 3))) & "-" & Hex(Device_Address(id, 2)) & "h: Checksum"
                 For Each frm As Form In frm_Main.MdiChildren
                     If frm.Text = window_Title Then  'if find the window ' Select it'
                         Open = True
