@@ -64,6 +64,11 @@ Public Class FilterTests
                 w.ckbx_FLP.Checked = True
                 Assert.True(Red_Pixels(w) > 100)
                 Assert.EndsWith(" deg", w.lbl_PhaseMargin.Text)
+                ' Clearing the nominal frequency box keeps the last frequency.
+                Dim nominal As Single = Board(38, 0)
+                w.txbx_NomFreq.Text = CStr(nominal)
+                w.txbx_NomFreq.Text = ""
+                Assert.Equal(nominal, Board(38, 0))
 
                 ' Drag the zero marker 74 pixels (half a decade) to the left.
                 Dim mx() As Single = GetType(frm_Filter).GetField("Marker_X", Flags).GetValue(w)

@@ -287,6 +287,14 @@ Public Class SetupConversionTests
         Assert.Equal(" 160%.. 19.2 V", VS3OVP_Conversion(39, 0))
         Assert.StartsWith(" 80%..", VS1FOVP_Conversion(0, 0))
         Assert.Equal(" 80%.. 9.6 V", VS1UVP_Conversion(64, 0))
+        ' OVS code 80 is half the nominal in a culture with a decimal comma too.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal(" 50%.. 6 V", OVS_Conversion(80, 0))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         ' The 120 mV range doubles every CS2 ampere figure; CCM codes 0..5 share code 5's.
         CS2_Nom(1, 0) = 0
         Dim a60 As Single = Val(Split(CS2OCP_Conversion(255, 0), "|")(1))

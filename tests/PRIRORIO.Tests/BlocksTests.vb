@@ -17,6 +17,8 @@ Public Class BlocksTests
         Assert.Equal(New Object() {outa, aux}, senders)
         Assert.False(blk.OUTARisingEdgeModulationEnabled)
         Assert.Equal(waveform1055.ModulationPolarity.POSITIVE, blk.AUXFallingEdgePolarity)
+        ' AUX takes the next row, right below SR2.
+        Assert.Equal(Child(Of Control)(blk, "SR2_PWMModulation").Bottom, aux.Top)
         blk.OUTBFallingEdgePolarity = waveform1055.ModulationPolarity.NEGATIVE
         Assert.Equal(1, Child(Of ComboBox)(Child(Of Control)(blk, "OUTB_PWMModulation"), "cmbx_FallingEdgePolarity").SelectedIndex)
         f.Close()
@@ -90,7 +92,7 @@ Public Class BlocksTests
         ' Limits 25 / 37.5 / 62.5 / 75 of 0..100; x 8 is the start of the fill.
         For Each c In {Tuple.Create(50.0, Color.FromArgb(27, 77, 101)), Tuple.Create(70.0, Color.FromArgb(183, 108, 34)),
                        Tuple.Create(90.0, Color.FromArgb(139, 27, 27)), Tuple.Create(30.0, Color.FromArgb(183, 108, 34)),
-                       Tuple.Create(10.0, Color.FromArgb(139, 27, 27))}
+                       Tuple.Create(10.0, Color.FromArgb(139, 27, 27)), Tuple.Create(75.0, Color.FromArgb(183, 108, 34))}
             bar.indicatorValue = c.Item1
             Assert.True(ColumnHas(bar.BackgroundImage, 8, 22, 28, c.Item2), c.Item1.ToString)
         Next
@@ -117,6 +119,10 @@ Public Class BlocksTests
         Assert.Equal(100, px().A)
         m.selectMarker()
         Assert.Equal(255, px().A)
+        ' A hidden MAX_RANGE marker shows again once it gets a drawn type.
+        m.markerType = horizontalBarMarker.markerEnum.MAX_RANGE
+        m.markerType = horizontalBarMarker.markerEnum.FAULT
+        Assert.True(m.Visible)
         Dim idle = dt.BackgroundImage
         Raise(dt, "OnMouseEnter", EventArgs.Empty)
         Assert.NotSame(idle, dt.BackgroundImage)
