@@ -135,20 +135,20 @@ Public Class FilterTests
         For Each chips In {"", "50"}
             Dim w = Open(chips)
             Try
-                    Dim top As Single = SwitchFreq_Val(0) * 1000 * 0.9F
-                    Dim gain = Function(f As Single) Run(w, "Digital_Mag", f) + Run(w, "LC_Mag", f) + Run(w, "FB_Mag", f)
-                    Dim phase = Function(f As Single) Run(w, "Digital_Phase", f) + Run(w, "LC_Phase", f) + Run(w, "FB_Phase", f)
-                    Dim f_gain, f_phase As Single
-                    For e As Single = 0 To 6 Step 0.002F
-                        Dim f As Single = 10 ^ e, g As Single = 10 ^ (e + 0.002F)
-                        If g >= top Then Exit For
-                        If Math.Sign(gain(f)) <> Math.Sign(gain(g)) Then f_gain = g
-                        If Math.Sign(phase(f) + 180) <> Math.Sign(phase(g) + 180) Then f_phase = g
-                    Next
-                    Assert.InRange(Val(w.lbl_GainCross.Text) * 1000 / f_gain, 0.97, 1.03)
-                    Assert.InRange(Val(w.lbl_PhaseMargin.Text) - (180 + phase(f_gain)), -5, 5)
-                    Assert.InRange(Val(w.lbl_PhaseCross.Text) * 1000 / f_phase, 0.97, 1.03)
-                    Assert.InRange(Val(w.lbl_GainMargin.Text) + gain(f_phase), -1.5, 1.5)
+                Dim top As Single = SwitchFreq_Val(0) * 1000 * 0.9F
+                Dim gain = Function(f As Single) Run(w, "Digital_Mag", f) + Run(w, "LC_Mag", f) + Run(w, "FB_Mag", f)
+                Dim phase = Function(f As Single) Run(w, "Digital_Phase", f) + Run(w, "LC_Phase", f) + Run(w, "FB_Phase", f)
+                Dim f_gain, f_phase As Single
+                For e As Single = 0 To 6 Step 0.002F
+                    Dim f As Single = 10 ^ e, g As Single = 10 ^ (e + 0.002F)
+                    If g >= top Then Exit For
+                    If Math.Sign(gain(f)) <> Math.Sign(gain(g)) Then f_gain = g
+                    If Math.Sign(phase(f) + 180) <> Math.Sign(phase(g) + 180) Then f_phase = g
+                Next
+                Assert.InRange(Val(w.lbl_GainCross.Text) * 1000 / f_gain, 0.97, 1.03)
+                Assert.InRange(Val(w.lbl_PhaseMargin.Text) - (180 + phase(f_gain)), -5, 5)
+                Assert.InRange(Val(w.lbl_PhaseCross.Text) * 1000 / f_phase, 0.97, 1.03)
+                Assert.InRange(Val(w.lbl_GainMargin.Text) + gain(f_phase), -1.5, 1.5)
             Finally
                 Close(w)
             End Try

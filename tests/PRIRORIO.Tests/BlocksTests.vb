@@ -2,7 +2,7 @@ Imports PRIRORIO10xx_GUI
 
 Public Class BlocksTests
 
-    ' Job 10: ticking an edge or picking a polarity on any row, AUX included, reaches the host with
+    ' Ticking an edge or picking a polarity on any row, AUX included, reaches the host with
     ' that row as sender (AUX changes were not passed on).
     <Fact>
     Public Sub PWM_block_passes_on_each_row_change_with_the_row_as_sender()
@@ -24,7 +24,7 @@ Public Class BlocksTests
         f.Close()
     End Sub
 
-    ' Job 11: the VSB block switches its rows with Enable, passes on row, gain and Auto Setup
+    ' The VSB block switches its rows with Enable, passes on row, gain and Auto Setup
     ' events, and keeps polarity by number across its two enums.
     <Fact>
     Public Sub VSB_block_enables_rows_and_passes_on_its_events()
@@ -51,7 +51,7 @@ Public Class BlocksTests
         f.Close()
     End Sub
 
-    ' Job 12: the GPIO polarity switch flips both switches; the logic gate and its 16-gate picker
+    ' The GPIO polarity switch flips both switches; the logic gate and its 16-gate picker
     ' report the choice.
     <Fact>
     Public Sub GPIO_switch_gate_and_picker_report_the_choice()
@@ -82,7 +82,7 @@ Public Class BlocksTests
         f.Close()
     End Sub
 
-    ' Job 13: the black-box bar colours its fill by the limits; a flag turns red on a fault.
+    ' The black-box bar colours its fill by the limits; a flag turns red on a fault.
     <Fact>
     Public Sub Blackbox_bar_colours_by_limits_and_flags_show_faults()
         Dim bar As New BlackboxIndicatorBar
@@ -106,7 +106,7 @@ Public Class BlocksTests
         f.Close()
     End Sub
 
-    ' Job 14: markers draw in their type's colour, dim when deselected and light up on hover.
+    ' Markers draw in their type's colour, dim when deselected and light up on hover.
     <Fact>
     Public Sub Markers_select_dim_and_highlight()
         Dim m As New horizontalBarMarker With {.interactable = True, .markerType = horizontalBarMarker.markerEnum.FAULT}
@@ -131,7 +131,7 @@ Public Class BlocksTests
         f.Close()
     End Sub
 
-    ' Job 15: clicking a bit digit flips it and reports the digit; the value follows.
+    ' Clicking a bit digit flips it and reports the digit; the value follows.
     <Fact>
     Public Sub BitLabel_click_flips_a_bit()
         Dim bl As New BitLabel1055
@@ -152,7 +152,7 @@ Public Class BlocksTests
         f.Close()
     End Sub
 
-    ' Job 16: the small buttons swap to their hover picture and back; a click still arrives.
+    ' The small buttons swap to their hover picture and back; a click still arrives.
     <Fact>
     Public Sub Hover_buttons_swap_pictures_and_click()
         Dim buttons As Control() = {New AutoSetupArrow With {.ArrowDirection = AutoSetupArrow.ArrowType.INCREASE}, New AutoSetupCheckmark, New frmVOUTButton,

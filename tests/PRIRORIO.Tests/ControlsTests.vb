@@ -2,7 +2,7 @@ Imports PRIRORIO10xx_GUI
 
 Public Class ControlsTests
 
-    ' Job 1: one button per window; a click reports that button; hovering an arrow scrolls.
+    ' One button per window; a click reports that button; hovering an arrow scrolls.
     <Fact>
     Public Sub WinNavi_strip_adds_clicks_scrolls_and_removes()
         Dim c As New WinNaviButtonContainer With {.Size = New Size(250, 30)}
@@ -34,7 +34,7 @@ Public Class ControlsTests
         f.Close()
     End Sub
 
-    ' Job 2: connected shows counts and both links blink; disconnected hides them.
+    ' Connected shows counts and both links blink; disconnected hides them.
     <Fact>
     Public Sub Link_indicator_connects_counts_blinks_and_disconnects()
         Dim li As New frm_Link_Indicator
@@ -59,7 +59,7 @@ Public Class ControlsTests
         f.Close()
     End Sub
 
-    ' Job 3: the bar fills to the value, clamps it to the range, and keeps its size.
+    ' The bar fills to the value, clamps it to the range, and keeps its size.
     <Fact>
     Public Sub Annotated_bar_shows_level_clamps_and_keeps_size()
         Dim b As New indicatedBarAnnotated With {.MinValue = 0, .MaxValue = 100, .HighLimitValue = 75, .LowLimitValue = 25}
@@ -77,7 +77,7 @@ Public Class ControlsTests
         f.Close()
     End Sub
 
-    ' Job 4: dashboard lamps light from flag bits; a block builds its named lamps.
+    ' Dashboard lamps light from flag bits; a block builds its named lamps.
     <Fact>
     Public Sub Indicator_lamps_light_and_blocks_build_their_lamps()
         Dim lamp As New indicator With {.IndicatorName = "OrFET", .Edge = 20}
@@ -118,7 +118,7 @@ Public Class ControlsTests
         Assert.Throws(Of ArgumentOutOfRangeException)(Sub() blk.setIndicatorState(3, indicator.indicatorState.green))
     End Sub
 
-    ' Job 6: typing a current keeps only a number that Val reads whole.
+    ' Typing a current keeps only a number that Val reads whole.
     <Fact>
     Public Sub Numeric_box_takes_only_a_number()
         Dim tb As New ValidatingTextBox With {.MaxLength = 4}

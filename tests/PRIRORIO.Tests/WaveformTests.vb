@@ -3,7 +3,7 @@ Imports PRIRORIO10xx_GUI
 
 Public Class WaveformTests
 
-    ' Job 7: drag an edge, nudge it with a step button, see the modulation range follow, disable.
+    ' Drag an edge, nudge it with a step button, see the modulation range follow, disable.
     <Theory>
     <InlineData(GetType(WaveformSettings1055))>
     <InlineData(GetType(WaveformSettings1046))>
@@ -120,7 +120,7 @@ Public Class WaveformTests
         f.Close()
     End Sub
 
-    ' Job 8: dragging the sync handle moves the rising edge in 1/16 period steps.
+    ' Dragging the sync handle moves the rising edge in 1/16 period steps.
     <Fact>
     Public Sub SyncWaveform_drag_sets_the_delay_index()
         Dim s As New SyncWaveform1055
@@ -164,7 +164,7 @@ Public Class WaveformTests
         Assert.Equal(2.5, s.WaveformRisingEdgeTime, 9)
     End Sub
 
-    ' Job 9: dragging the snubber markers sets delay (5 ns grid) and on-time (20 ns grid).
+    ' Dragging the snubber markers sets delay (5 ns grid) and on-time (20 ns grid).
     <Fact>
     Public Sub SnubberWaveform_drag_sets_delay_and_on_time()
         Dim s As New SnubberORWaveform1055
