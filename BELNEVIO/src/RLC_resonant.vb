@@ -106,7 +106,7 @@ Public Class RLC_resonant
         ' font, brush and graphics are disposed.
         Dim oldImage As Image = Me.BackgroundImage
         Me.BackgroundImage = tempImage
-        If oldImage IsNot Nothing AndAlso oldImage IsNot tempImage Then oldImage.Dispose()
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         tempFont.Dispose()
         tempBrush.Dispose()

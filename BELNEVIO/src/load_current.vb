@@ -152,7 +152,7 @@ Public Class load_current
 
         Dim oldBm As Image = Me.BackgroundImage
         Me.BackgroundImage = bm        'Set the background as the composite image instead of plain jpg
-        If oldBm IsNot Nothing AndAlso oldBm IsNot bm Then oldBm.Dispose()
+        If oldBm IsNot Nothing Then oldBm.Dispose()
         brush.Dispose()
         brushC.Dispose()
         g.Dispose()
