@@ -104,11 +104,11 @@ Public Class LC_stage_clickable
                 ' Each stage is 50 wide, at x 5 and x 55, so a width of 110 covers both and 55
                 ' covers only the first.
                 hover.Size = New Size(110, Size.Height)
-                BackgroundImage = singleStageBackgroundImage
+                BackgroundImage = doubleStageBackgroundImage
             Case Else
                 LC_stage2.Visible = False
                 hover.Size = New Size(55, Size.Height)
-                BackgroundImage = doubleStageBackgroundImage
+                BackgroundImage = singleStageBackgroundImage
         End Select
     End Sub
     Private Sub updateValues(sender As Object, e As EventArgs) Handles popup.valueEdited

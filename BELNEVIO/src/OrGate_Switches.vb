@@ -153,9 +153,13 @@ Public Class OrGate_Switches
         End Get
         Set(ByVal value() As Integer)
             closed = value
-            ' A nonzero Length counts as True. A one-element array throws in closeSwitches, which
-            ' reads closed(1).
+            ' A nonzero Length counts as True. A one-element array throws, as closed(1) is read
+            ' below.
             If value.Length Then
+                ' The wires follow the closed range when the inputs are laid out, so they are laid
+                ' out again first.
+                removeControls()
+                adjustInputs()
                 closeSwitches()
                 Me.Invalidate()
             End If

@@ -53,7 +53,7 @@ Public Class frm_Adaptive
 
         For i = 0 To 13
             For i_2 = 0 To 13
-                If Temp_search(i) = Temp_Arrange(i_2, 1) Then
+                If Temp_search(i) = CSng(Val(Temp_Arrange(i_2, 1))) Then
                     Arrange(i, 0) = Temp_Arrange(i_2, 0)
                     Arrange(i, 1) = Temp_Arrange(i_2, 1)
                     ' Marks this row as used so that two equal values land on two different rows
@@ -434,23 +434,25 @@ Public Class frm_Adaptive
     End Sub
 
     Private Sub btn_Apply_Click(sender As Object, e As EventArgs) Handles btn_Apply.Click
-        Apply_Changes()
+        If Not Apply_Changes() Then Exit Sub
         Variable_Change = False
         ' Image 1 marks the settings as applied, and image 0 marks them as changed but not yet
         ' sent.
         btn_Apply.BackgroundImage = (frm_Main.imlst_Buttons.Images(1))
     End Sub
     ''' <summary>
-    ''' Writes go in a fixed order with "Go PWM" last, and the first write that fails stops the rest.
+    ''' Writes go in a fixed order with "Go PWM" last, and the first write that fails stops the rest
+    ''' and gives False.
     ''' </summary>
-    Public Sub Apply_Changes()
-        If Set_Val("DTThresh", Me.Name) = False Then Exit Sub
-        If Set_Val("DT", Me.Name) = False Then Exit Sub
-        If Set_Val("DTUpdate", Me.Name) = False Then Exit Sub
-        If Set_Val("DTAvgT", Me.Name) = False Then Exit Sub
-        If Set_Val("DTScale", Me.Name) = False Then Exit Sub
-        If Set_Val("Go PWM", Me.Name) = False Then Exit Sub
-    End Sub
+    Public Function Apply_Changes() As Boolean
+        If Set_Val("DTThresh", Me.Name) = False Then Exit Function
+        If Set_Val("DT", Me.Name) = False Then Exit Function
+        If Set_Val("DTUpdate", Me.Name) = False Then Exit Function
+        If Set_Val("DTAvgT", Me.Name) = False Then Exit Function
+        If Set_Val("DTScale", Me.Name) = False Then Exit Function
+        If Set_Val("Go PWM", Me.Name) = False Then Exit Function
+        Return True
+    End Function
 
     Private Sub cmb_cycles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_cycles.SelectedIndexChanged
         ' Index n means 2^n cycles, so 0 to 7 gives 1 to 128; when nothing is selected the index

@@ -1,9 +1,9 @@
 Public Class frm_EEPROM
 
     Private Sub txbx_Input_TextChanged(sender As Object, e As System.EventArgs) Handles txbx_Input.TextChanged
-        ' Clearing the box stops here, so the label and buffer are not updated; btn_Reset zeroes
-        ' them itself.
-        If txbx_Input.Text = "" Then Exit Sub
+        ' btn_Reset empties the list before it clears the box and zeroes the label and buffer
+        ' itself, so its clearing stops here; a box emptied by typing zeroes the page below.
+        If txbx_Input.Text = "" And lv_dec.Items.Count = 0 Then Exit Sub
         lbl_char.Text = Str(512 - Me.txbx_Input.TextLength) & " Characters left"
         Dim LenStr As Integer, StrConcat As String, Y As Integer
 

@@ -283,41 +283,42 @@ Partial Public Class frm_PWM
 
     ''' <summary>
     ''' Writes every setting of the window in the order Get_Values reads them, then latches them
-    ''' with Go PWM. The first failed write stops the sequence.
+    ''' with Go PWM. The first failed write stops the sequence and gives False.
     ''' </summary>
-    Public Sub Apply_Changes()
-        If Not Set_Val("SwitchFreq", Me.Name) Then Exit Sub
-        If Not Set_Val("AuxFreq", Me.Name) Then Exit Sub
-        If Not Set_Val("Full Bridge", Me.Name) Then Exit Sub
-        If Not Set_Val("ModH", Me.Name) Then Exit Sub
-        If Not Set_Val("ModE", Me.Name) Then Exit Sub
-        If Not Set_Val("ModS", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTA_R", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTA_F", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTB_R", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTB_F", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTC_R", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTC_F", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTD_R", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTD_F", Me.Name) Then Exit Sub
-        If Not Set_Val("SR1_R", Me.Name) Then Exit Sub
-        If Not Set_Val("SR1_F", Me.Name) Then Exit Sub
-        If Not Set_Val("SR2_R", Me.Name) Then Exit Sub
-        If Not Set_Val("SR2_F", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTAUX_R", Me.Name) Then Exit Sub
-        If Not Set_Val("OUTAUX_F", Me.Name) Then Exit Sub
-        If Not Set_Val("PWMD", Me.Name) Then Exit Sub
-        If Not Set_Val("Pulse Skip", Me.Name) Then Exit Sub
-        If Not Set_Val("Pulse Skip0", Me.Name) Then Exit Sub
-        If Not Set_Val("Reg Aux", Me.Name) Then Exit Sub
-        If Not Set_Val("VS Mod", Me.Name) Then Exit Sub
-        If Not Set_Val("VS Enable", Me.Name) Then Exit Sub
-        If Not Set_Val("SR Delay", Me.Name) Then Exit Sub
+    Public Function Apply_Changes() As Boolean
+        If Not Set_Val("SwitchFreq", Me.Name) Then Exit Function
+        If Not Set_Val("AuxFreq", Me.Name) Then Exit Function
+        If Not Set_Val("Full Bridge", Me.Name) Then Exit Function
+        If Not Set_Val("ModH", Me.Name) Then Exit Function
+        If Not Set_Val("ModE", Me.Name) Then Exit Function
+        If Not Set_Val("ModS", Me.Name) Then Exit Function
+        If Not Set_Val("OUTA_R", Me.Name) Then Exit Function
+        If Not Set_Val("OUTA_F", Me.Name) Then Exit Function
+        If Not Set_Val("OUTB_R", Me.Name) Then Exit Function
+        If Not Set_Val("OUTB_F", Me.Name) Then Exit Function
+        If Not Set_Val("OUTC_R", Me.Name) Then Exit Function
+        If Not Set_Val("OUTC_F", Me.Name) Then Exit Function
+        If Not Set_Val("OUTD_R", Me.Name) Then Exit Function
+        If Not Set_Val("OUTD_F", Me.Name) Then Exit Function
+        If Not Set_Val("SR1_R", Me.Name) Then Exit Function
+        If Not Set_Val("SR1_F", Me.Name) Then Exit Function
+        If Not Set_Val("SR2_R", Me.Name) Then Exit Function
+        If Not Set_Val("SR2_F", Me.Name) Then Exit Function
+        If Not Set_Val("OUTAUX_R", Me.Name) Then Exit Function
+        If Not Set_Val("OUTAUX_F", Me.Name) Then Exit Function
+        If Not Set_Val("PWMD", Me.Name) Then Exit Function
+        If Not Set_Val("Pulse Skip", Me.Name) Then Exit Function
+        If Not Set_Val("Pulse Skip0", Me.Name) Then Exit Function
+        If Not Set_Val("Reg Aux", Me.Name) Then Exit Function
+        If Not Set_Val("VS Mod", Me.Name) Then Exit Function
+        If Not Set_Val("VS Enable", Me.Name) Then Exit Function
+        If Not Set_Val("SR Delay", Me.Name) Then Exit Function
         Set_Val("Go PWM", Me.Name)
-    End Sub
+        Return True
+    End Function
 
     Private Sub Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Apply.Click
-        Apply_Changes()
+        If Not Apply_Changes() Then Exit Sub
         Variable_Change = False
         Apply.OriginalButtonColor = SystemColors.HotTrack
     End Sub

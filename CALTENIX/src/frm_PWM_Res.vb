@@ -228,40 +228,42 @@ Public Class frm_PWM_Res
         Return time * 200 * md_Declarations.AuxFreq_Val(Name) / 1000 + 50
     End Function
 
-    Public Sub Apply_Changes()
-        ' The first failed write stops the sequence, and the writes before it stay on the device.
-        If md_Conversion.Set_Val("ROUTA_R", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("ROUTA_F", Name) = False Then Exit Sub
+    Public Function Apply_Changes() As Boolean
+        ' The first failed write stops the sequence and gives False, and the writes before it stay
+        ' on the device.
+        If md_Conversion.Set_Val("ROUTA_R", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("ROUTA_F", Name) = False Then Exit Function
 
-        If md_Conversion.Set_Val("ROUTB_R", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("ROUTB_F", Name) = False Then Exit Sub
+        If md_Conversion.Set_Val("ROUTB_R", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("ROUTB_F", Name) = False Then Exit Function
 
-        If md_Conversion.Set_Val("ROUTC_R", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("ROUTC_F", Name) = False Then Exit Sub
+        If md_Conversion.Set_Val("ROUTC_R", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("ROUTC_F", Name) = False Then Exit Function
 
-        If md_Conversion.Set_Val("ROUTD_R", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("ROUTD_F", Name) = False Then Exit Sub
+        If md_Conversion.Set_Val("ROUTD_R", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("ROUTD_F", Name) = False Then Exit Function
 
-        If md_Conversion.Set_Val("RSR1_R", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("RSR1_F", Name) = False Then Exit Sub
+        If md_Conversion.Set_Val("RSR1_R", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("RSR1_F", Name) = False Then Exit Function
 
-        If md_Conversion.Set_Val("RSR2_R", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("RSR2_F", Name) = False Then Exit Sub
+        If md_Conversion.Set_Val("RSR2_R", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("RSR2_F", Name) = False Then Exit Function
 
-        If md_Conversion.Set_Val("OUTAUX_R", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("OUTAUX_F", Name) = False Then Exit Sub
+        If md_Conversion.Set_Val("OUTAUX_R", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("OUTAUX_F", Name) = False Then Exit Function
 
-        If md_Conversion.Set_Val("MXFreq", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("MNFreq", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("AuxFreq", Name) = False Then Exit Sub
+        If md_Conversion.Set_Val("MXFreq", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("MNFreq", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("AuxFreq", Name) = False Then Exit Function
 
-        If md_Conversion.Set_Val("PWMD", Name) = False Then Exit Sub
-        If md_Conversion.Set_Val("Burst Mode", Name) = False Then Exit Sub
+        If md_Conversion.Set_Val("PWMD", Name) = False Then Exit Function
+        If md_Conversion.Set_Val("Burst Mode", Name) = False Then Exit Function
 
         ' The result of "Go PWM" is not acted on.
         If md_Conversion.Set_Val("Go PWM", Name) = False Then
         End If
-    End Sub
+        Return True
+    End Function
     ''' <summary>
     ''' Period is not updated here.
     ''' </summary>
@@ -397,10 +399,12 @@ Public Class frm_PWM_Res
         valid_time = True
         ' Once one output fails, valid_time stays False for the rest of the loop, so every later
         ' output also has its delays reset. Outputs 0 to 3 reset to 0 and the SR outputs (4, 5)
-        ' reset to 160.
+        ' reset to 160. Times are in seconds and are compared in whole ns, so an edge may fall up
+        ' to 160 ns past the period. The period comes from MNFreq_Val, as in D_2_T, because
+        ' period is still zero at first load, when Win_Setup sets the maximum frequency first.
         For i = 0 To 5
-            If md_Declarations.Res_PWM_T(0, i, Name) > period + 160 Then valid_time = False
-            If md_Declarations.Res_PWM_T(1, i, Name) > period + 160 Then valid_time = False
+            If Math.Round(md_Declarations.Res_PWM_T(0, i, Name) / 0.000000001) > Math.Round(1000000 / md_Declarations.MNFreq_Val(Name)) + 160 Then valid_time = False
+            If Math.Round(md_Declarations.Res_PWM_T(1, i, Name) / 0.000000001) > Math.Round(1000000 / md_Declarations.MNFreq_Val(Name)) + 160 Then valid_time = False
             If md_Declarations.Res_PWM_T(1, i, Name) < 0 Then valid_time = False
             If md_Declarations.Res_PWM_T(0, i, Name) > md_Declarations.Res_PWM_T(1, i, Name) Then valid_time = False
             If valid_time = False Then
@@ -638,7 +642,7 @@ Public Class frm_PWM_Res
     End Function
 
     Private Sub btn_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Apply.Click
-        Apply_Changes()
+        If Not Apply_Changes() Then Exit Sub
         Variable_Change = False
         btn_Apply.BackgroundImage = frm_Main.imlst_Buttons.Images(1)
     End Sub
@@ -690,8 +694,8 @@ Public Class frm_PWM_Res
     Private Function CMB_2_T(ByVal cmb As Integer) As Single
         Dim time As Single
         ' Even entries are rising edges (T index 0) and odd entries are falling edges (T index 1),
-        ' with entry / 2 giving the output. Entries 12 and 13 read the AUX times. With no
-        ' selection (-1), the result is 0.
+        ' with entry / 2 giving the output. Entries 12 and 13 read the AUX times, held in us. With
+        ' no selection (-1), the result is 0.
         Select Case cmb
             Case 0
                 time = md_Declarations.Res_PWM_T(0, 0, Name)
@@ -718,9 +722,9 @@ Public Class frm_PWM_Res
             Case 11
                 time = md_Declarations.Res_PWM_T(1, 5, Name)
             Case 12
-                time = md_Declarations.OUTAUX_T(0, Name)
+                time = md_Declarations.OUTAUX_T(0, Name) * 0.000001
             Case 13
-                time = md_Declarations.OUTAUX_T(1, Name)
+                time = md_Declarations.OUTAUX_T(1, Name) * 0.000001
 
         End Select
         Return time

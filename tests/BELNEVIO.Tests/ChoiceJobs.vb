@@ -117,6 +117,11 @@ Public Class ChoiceJobs
             Dim before As Integer = g.Get_SW(6).Get_State
             ClickOn(g.Get_SW(6))
             Assert.Equal(1, n) : Assert.Equal(1 - before, g.Get_SW(6).Get_State)
+            ' 13 inputs with 0 to 2 closed: a wire for input 2, none for 3.
+            g.amountOfInputs = 13
+            g.closedInputs = {0, 2}
+            Dim wires As Bitmap = g.BackgroundImage
+            Assert.Equal({True, False}, {wires.GetPixel(95, 66).A > 0, wires.GetPixel(95, 91).A > 0})
         End Using
     End Sub
 End Class

@@ -67,6 +67,16 @@ Public Class PwmTests
             Assert.Equal(Color.Maroon, w.Apply.OriginalButtonColor)
             Click(w.Apply)
             Assert.Equal(SystemColors.HotTrack, w.Apply.OriginalButtonColor)
+            If chips <> "" Then
+                ' With no chip answering, the edit stays pending.
+                g.set_initial(3, 13)
+                Device_Address(0, 2) = &H51
+                Click(w.Apply)
+                Device_Address(0, 2) = &H50
+                Assert.Equal(Color.Maroon, w.Apply.OriginalButtonColor)
+                g.set_initial(3, 12)
+                Click(w.Apply)
+            End If
             ' 195.3 kHz, SR delay 60 ns, OUTA fall 2.286 us = 457 x 5 ns (1C9h), OUTB fall 1.429
             ' us = 286 (11Eh), OUTA rise 0.571 us = 114 (72h) still modulated negative, OUTC fall
             ' modulated positive, AUX rise negative, Regulate with AUX, OUTA fall VSB negative, Go PWM.
@@ -115,11 +125,24 @@ Public Class PwmTests
             w.ckbx_BMSS.Checked = True
             w.btn_Apply.PerformClick()
             Assert.Equal({100, &H82, &HC5, 6}, {Reg(&H46), Reg(&H5D), Reg(&H4A), Reg(&H7F)})
+            If chips <> "" Then
+                ' With no chip answering, the edit stays pending, so the preset asks first.
+                w.ckbx_BMSS.Checked = False
+                Device_Address(0, 2) = &H51
+                w.btn_Apply.PerformClick()
+                Device_Address(0, 2) = &H50
+                Dim box As Timer = Answer("Yes")
+                w.rdbtn_ADI.Checked = True
+                Assert.False(box.Enabled)
+            End If
 
             ' The recommended preset loads the AUX times at its frequency; Reset reads the device.
             w.rdbtn_ADI.Checked = True
             Assert.Equal({16, 0}, {w.cmb_AuxFreq.SelectedIndex, CInt(w.ckbx_DA.CheckState)})
             Assert.Equal("TF = 4.715 us", w.lbl_7F.Text)
+            w.cmb_DeltaT1.SelectedIndex = 13
+            w.cmb_DeltaT2.SelectedIndex = 12
+            Assert.Equal("4.715 us", w.lbl_deltaT.Text)
             w.btn_Reset.PerformClick()
             Assert.True(w.ckbx_DA.Checked)
 
@@ -131,6 +154,14 @@ Public Class PwmTests
             Assert.Null(Child(Of frm_PWM_Res)())
             Assert.False(Navi(title))
             Assert.Equal(&H80, Reg(&H5D))
+
+            ' At 2.5 MHz a 635 ns fall delay of OUTA ends past the period: a warning, and reset to 0.
+            SetRegs({{&H42, 5}, {&H43, 127}})
+            Dim warning As Timer = Answer("OK")
+            Open_Window("PWM SR Res", 0)
+            w = Child(Of frm_PWM_Res)()
+            Assert.Equal({"False", "DF = 0 ns"}, {CStr(warning.Enabled), w.lbl_1F.Text})
+            w.btn_Close.PerformClick()
             For i As Integer = 0 To regs.Length - 1
                 I2C(0, regs(i), "W", 7, 0, keep(i))
             Next

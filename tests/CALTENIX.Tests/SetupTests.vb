@@ -233,6 +233,14 @@ Public Class SetupTests
             down.Invoke(w, {New MouseEventArgs(MouseButtons.Left, 1, 303, 34 + 28 * 3, 0)})
             w.btn_Apply.PerformClick()
             Assert.Equal({5, 3, 6}, {Field(&H69, 7, 4), Field(&H69, 3, 0), Field(&H7F, 7, 0)})
+            If chips <> "" Then
+                ' With no chip answering, the button keeps its picture.
+                Dim shown As Image = w.btn_Apply.BackgroundImage
+                Device_Address(0, 2) = &H51
+                w.btn_Apply.PerformClick()
+                Device_Address(0, 2) = &H50
+                Assert.Same(shown, w.btn_Apply.BackgroundImage)
+            End If
             Dim title As String = w.Text
             Click(w.btn_frm_Adaptive_exit)
             Assert.True(w.IsDisposed)

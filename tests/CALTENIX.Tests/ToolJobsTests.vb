@@ -152,8 +152,12 @@ Public Class ToolJobsTests
             w.cmb_Page.SelectedIndex = 0
             Assert.StartsWith("Hello", w.txbx_Input.Text)
             Assert.Equal({"72", "0"}, {w.lv_dec.Items(0).SubItems(1).Text, w.lv_dec.Items(5).SubItems(1).Text})
+            ' Deleted by keys, not Clear: the page is zeros too.
+            w.txbx_Input.Text = ""
+            Assert.Equal({"0", "512"}, {w.lv_dec.Items(0).SubItems(1).Text, CStr(w.lv_dec.Items.Count)})
+            w.txbx_Input.Text = "Hello"
             w.btn_Reset.PerformClick()
-            Assert.Equal({"", "0"}, {w.txbx_Input.Text, w.lv_dec.Items(0).SubItems(1).Text})
+            Assert.Equal({"", "0", "512"}, {w.txbx_Input.Text, w.lv_dec.Items(0).SubItems(1).Text, CStr(w.lv_dec.Items.Count)})
             w.Close()
         Next
     End Sub
